@@ -428,6 +428,7 @@ Partial Public Class Form1
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.MaximizeBox = False
+        Me.Menu = Me.MainMenu1
         Me.Name = "Form1"
         Me.Text = "Tweak SAP GUI"
         Me.selPanel.ResumeLayout(False)
