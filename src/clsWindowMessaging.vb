@@ -8,6 +8,11 @@ Public Class clsWindowMessaging
 
     Public Declare Function RegisterWindowMessage Lib "user32" Alias "RegisterWindowMessageA" (ByVal lpString As String) As IntPtr
     Public Declare Function FindWindow Lib "user32" Alias "FindWindowA" (ByVal lpClassName As String, ByVal lpWindowName As String) As IntPtr
+    ''' <summary>
+    ''' FindWindowA with a null title. A String parameter of a Declare is copied back after the call,
+    ''' which fails under Mono when the String is Nothing.
+    ''' </summary>
+    Public Declare Function FindWindow Lib "user32" Alias "FindWindowA" (ByVal lpClassName As String, ByVal lpWindowName As IntPtr) As IntPtr
     Public Declare Function PostMessage Lib "user32" Alias "PostMessageA" (ByVal hwnd As IntPtr, ByVal wMsg As IntPtr, ByVal wParam As Integer, ByVal lParam As Integer) As IntPtr
 
     Public Const HWND_BROADCAST As Integer = &HFFFF
@@ -56,8 +61,7 @@ Public Class clsWindowMessaging
     ''' </summary>
     Public Shared ReadOnly Property FindRunningWindowByClass(ByVal classname As String) As Boolean
         Get
-            Dim wintitle As String = Nothing
-            Dim hwnd As IntPtr = FindWindow(classname, wintitle)
+            Dim hwnd As IntPtr = FindWindow(classname, IntPtr.Zero)
             Return (CInt(hwnd) <> 0)
         End Get
     End Property
