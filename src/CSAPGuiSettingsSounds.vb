@@ -115,6 +115,7 @@ Public Class CSAPGuiSettingsSounds
 
             objKey.Close()
         End If
+        backupSet = workingSet
 
     End Sub
 
