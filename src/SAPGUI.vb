@@ -770,6 +770,7 @@ Public Class SAPGUI
                 tnode.InnerText = fixFont.Size
                 tnode = doc.SelectSingleNode("/DefaultTheme/Fonts/Fix/Facename")
                 tnode.InnerText = fixFont.Name
+                doc.Save(text)
 
 
                 text = GetInstallDir() + "\themes\tradeshow\theme.xml"
@@ -782,6 +783,7 @@ Public Class SAPGUI
                 tnode.InnerText = fixFont.Size
                 tnode = doc.SelectSingleNode("/DefaultTheme/Fonts/Fix/Facename")
                 tnode.InnerText = fixFont.Name
+                doc.Save(text)
 
                 text = GetInstallDir() + "\themes\streamline\theme.xml"
                 doc.Load(text)
@@ -793,6 +795,7 @@ Public Class SAPGUI
                 tnode.InnerText = fixFont.Size
                 tnode = doc.SelectSingleNode("/DefaultTheme/Fonts/Fix/Facename")
                 tnode.InnerText = fixFont.Name
+                doc.Save(text)
 
                 text = GetInstallDir() + "\themes\HighCont\theme.xml"
                 doc.Load(text)
@@ -804,6 +807,7 @@ Public Class SAPGUI
                 tnode.InnerText = fixFont.Size
                 tnode = doc.SelectSingleNode("/DefaultTheme/Fonts/Fix/Facename")
                 tnode.InnerText = fixFont.Name
+                doc.Save(text)
             Catch ex As System.IO.DirectoryNotFoundException
                 MsgBox("Themes file '" & text & "' not installed on this machine", MsgBoxStyle.Critical)
             End Try
