@@ -1,17 +1,7 @@
-Imports Microsoft.Win32
-
 ''' <summary>
 ''' Jobs 5, 8, 9, 10, 13 to 16 as Form1 joins them.
 ''' </summary>
 Public Class PaneJobsTests
-
-    Private Shared Function Value(ByVal keyPath As String, ByVal name As String) As Object
-        Return Registry.CurrentUser.OpenSubKey(keyPath).GetValue(name)
-    End Function
-
-    Private Shared Sub SetValue(ByVal keyPath As String, ByVal name As String, ByVal v As Object)
-        Registry.CurrentUser.CreateSubKey(keyPath).SetValue(name, v)
-    End Sub
 
     <Fact>
     Sub OverviewPanesShowTheirTexts()
@@ -30,8 +20,8 @@ Public Class PaneJobsTests
 
     <Fact>
     Sub KeyboardBoxSetsItsFlagAndAutoSelectFollowsInsertMode()
-        SetValue(SAPGUI.cRegPathCustomize, "Edit.InsertMode", 0)
-        SetValue(SAPGUI.cRegPathCustomize, "PositionTAB", 0)
+        SetRegistryValue(SAPGUI.cRegPathCustomize, "Edit.InsertMode", 0)
+        SetRegistryValue(SAPGUI.cRegPathCustomize, "PositionTAB", 0)
         Dim f As Form1 = ShowMainForm()
         Try
             Dim pane As PaneAcc2 = CType(SelectNode(f, "Keyboard Settings"), PaneAcc2)
@@ -40,8 +30,8 @@ Public Class PaneJobsTests
             Assert.True(pane.ckAutoSelect.Enabled)
             pane.ckRememberCursorPos.Checked = True
             f.DoApply()
-            Assert.Equal(1, Value(SAPGUI.cRegPathCustomize, "PositionTAB"))
-            Assert.Equal(1, Value(SAPGUI.cRegPathCustomize, "Edit.InsertMode"))
+            Assert.Equal(1, RegistryValue(SAPGUI.cRegPathCustomize, "PositionTAB"))
+            Assert.Equal(1, RegistryValue(SAPGUI.cRegPathCustomize, "Edit.InsertMode"))
         Finally
             f.Close()
         End Try
@@ -49,8 +39,8 @@ Public Class PaneJobsTests
 
     <Fact>
     Sub TooltipListAndWideCursorMapToTheirValues()
-        SetValue(SAPGUI.cRegPathCustomize, "BubbleDelay", 0)
-        SetValue(SAPGUI.cRegPathCustomize, "Edit.CaretWidth", 1)
+        SetRegistryValue(SAPGUI.cRegPathCustomize, "BubbleDelay", 0)
+        SetRegistryValue(SAPGUI.cRegPathCustomize, "Edit.CaretWidth", 1)
         Dim f As Form1 = ShowMainForm()
         Try
             Dim pane As PaneAcc3 = CType(SelectNode(f, "Visualization & Interaction"), PaneAcc3)
@@ -60,11 +50,11 @@ Public Class PaneJobsTests
                 pane = CType(f.panelMain.Controls(0), PaneAcc3)
                 pane.cbTooltipAppearance.SelectedIndex = mapping(0)
                 f.DoApply()
-                Assert.Equal(mapping(1), Value(SAPGUI.cRegPathCustomize, "BubbleDelay"))
+                Assert.Equal(mapping(1), RegistryValue(SAPGUI.cRegPathCustomize, "BubbleDelay"))
             Next
             CType(f.panelMain.Controls(0), PaneAcc3).ckCaretWidth.Checked = True
             f.DoApply()
-            Assert.Equal(3, Value(SAPGUI.cRegPathCustomize, "Edit.CaretWidth"))
+            Assert.Equal(3, RegistryValue(SAPGUI.cRegPathCustomize, "Edit.CaretWidth"))
         Finally
             f.Close()
         End Try
@@ -77,14 +67,14 @@ Public Class PaneJobsTests
             Dim pane As PaneSound1 = CType(SelectNode(f, "Sound Settings"), PaneSound1)
             pane.CheckboxSound.Checked = False
             f.DoApply()
-            Assert.Equal("Off", Value(SAPGUI.cRegPathAppearance, "Sound"))
-            Assert.Equal(0, Value(SAPGUI.cRegPathCustomize, "BeepError"))
+            Assert.Equal("Off", RegistryValue(SAPGUI.cRegPathAppearance, "Sound"))
+            Assert.Equal(0, RegistryValue(SAPGUI.cRegPathCustomize, "BeepError"))
             pane = CType(f.panelMain.Controls(0), PaneSound1)
             Assert.False(pane.ButtonPlay.Enabled)
             pane.CheckboxSound.Checked = True
             f.DoApply()
-            Assert.Equal("On", Value(SAPGUI.cRegPathAppearance, "Sound"))
-            Assert.Equal(1, Value(SAPGUI.cRegPathCustomize, "BeepAbort"))
+            Assert.Equal("On", RegistryValue(SAPGUI.cRegPathAppearance, "Sound"))
+            Assert.Equal(1, RegistryValue(SAPGUI.cRegPathCustomize, "BeepAbort"))
             pane = CType(f.panelMain.Controls(0), PaneSound1)
             For Each row As Integer In {0, 1}
                 pane.ListViewSounds.Items(row).Selected = True
@@ -102,9 +92,9 @@ Public Class PaneJobsTests
     <Fact>
     Sub RevertBringsBackTheValuesRead()
         SAPGUI.SetCurrentTheme("Enjoy")
-        SetValue(SAPGUI.cRegPathCustomize, "UseClientAccesskeys", 0)
-        SetValue(SAPGUI.cRegPathCustomize, "BeepError", 1)
-        SetValue(SAPGUI.cRegPathAppearance, "Sound", "On")
+        SetRegistryValue(SAPGUI.cRegPathCustomize, "UseClientAccesskeys", 0)
+        SetRegistryValue(SAPGUI.cRegPathCustomize, "BeepError", 1)
+        SetRegistryValue(SAPGUI.cRegPathAppearance, "Sound", "On")
         Dim f As Form1 = ShowMainForm()
         Try
             CType(SelectNode(f, "Keyboard Settings"), PaneAcc2).ckAccesskeys.Checked = True
@@ -112,11 +102,11 @@ Public Class PaneJobsTests
             f.DoApply()
             Assert.Equal("Tradeshow", SAPGUI.GetCurrentTheme())
             f.ButtonReset.PerformClick()
-            Assert.Equal(0, Value(SAPGUI.cRegPathCustomize, "UseClientAccesskeys"))
+            Assert.Equal(0, RegistryValue(SAPGUI.cRegPathCustomize, "UseClientAccesskeys"))
             Assert.Equal("Enjoy", SAPGUI.GetCurrentTheme())
             f.DoApply()
-            Assert.Equal("On", Value(SAPGUI.cRegPathAppearance, "Sound"))
-            Assert.Equal(1, Value(SAPGUI.cRegPathCustomize, "BeepError"))
+            Assert.Equal("On", RegistryValue(SAPGUI.cRegPathAppearance, "Sound"))
+            Assert.Equal(1, RegistryValue(SAPGUI.cRegPathCustomize, "BeepError"))
         Finally
             f.Close()
         End Try
@@ -125,18 +115,18 @@ Public Class PaneJobsTests
     <Fact>
     Sub FactoryDefaultsRestoreEachGroup()
         SAPGUI.SetCurrentTheme("Streamline")
-        SetValue(SAPGUI.cRegPathCustomize, "UseClientAccesskeys", 1)
-        SetValue(SAPGUI.cRegPathCustomize, "BeepError", 1)
-        SetValue(SAPGUI.cRegPathAppearance, "Sound", "Off")
+        SetRegistryValue(SAPGUI.cRegPathCustomize, "UseClientAccesskeys", 1)
+        SetRegistryValue(SAPGUI.cRegPathCustomize, "BeepError", 1)
+        SetRegistryValue(SAPGUI.cRegPathAppearance, "Sound", "Off")
         Dim f As Form1 = ShowMainForm()
         Try
             f.MenuItemResetFactory.PerformClick()
-            Assert.Equal(0, Value(SAPGUI.cRegPathCustomize, "UseClientAccesskeys"))
+            Assert.Equal(0, RegistryValue(SAPGUI.cRegPathCustomize, "UseClientAccesskeys"))
             Assert.Equal("Enjoy", SAPGUI.GetCurrentTheme())
-            Assert.Equal(1, Value(SAPGUI.cRegPathCustomize, "BeepError"))
+            Assert.Equal(1, RegistryValue(SAPGUI.cRegPathCustomize, "BeepError"))
             f.DoApply()
-            Assert.Equal("On", Value(SAPGUI.cRegPathAppearance, "Sound"))
-            Assert.Equal(0, Value(SAPGUI.cRegPathCustomize, "BeepError"))
+            Assert.Equal("On", RegistryValue(SAPGUI.cRegPathAppearance, "Sound"))
+            Assert.Equal(0, RegistryValue(SAPGUI.cRegPathCustomize, "BeepError"))
         Finally
             f.Close()
         End Try

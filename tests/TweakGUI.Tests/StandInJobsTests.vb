@@ -6,10 +6,6 @@ Imports Microsoft.Win32
 ''' </summary>
 Public Class StandInJobsTests
 
-    Private Shared Function CustomizeValue(ByVal name As String) As Object
-        Return Registry.CurrentUser.OpenSubKey(SAPGUI.cRegPathCustomize).GetValue(name)
-    End Function
-
     <Fact>
     Sub SystemInformationShowsTheClientRelease()
         Dim f As Form1 = ShowMainForm()
@@ -88,8 +84,8 @@ Public Class StandInJobsTests
         Try
             Dim pane As Control = SelectNode(f, "Font Settings")
             CType(FindControl(pane, "btRevertPF"), Button).PerformClick()
-            Assert.Equal(12, CustomizeValue("Prop.Size"))
-            Assert.Equal(New Drawing.Font("Arial", 12).Name, CustomizeValue("Prop.Facename"))
+            Assert.Equal(12, RegistryValue(SAPGUI.cRegPathCustomize, "Prop.Size"))
+            Assert.Equal(New Drawing.Font("Arial", 12).Name, RegistryValue(SAPGUI.cRegPathCustomize, "Prop.Facename"))
         Finally
             f.Close()
         End Try
@@ -107,7 +103,7 @@ Public Class StandInJobsTests
             CType(FindControl(f.panelMain, "lvMenu"), ListView).Items(4).Selected = True
             Dim before As Integer = File.ReadAllLines(log).Length
             f.DoApply()
-            Assert.Equal(1, CustomizeValue("UseClientAccesskeys"))
+            Assert.Equal(1, RegistryValue(SAPGUI.cRegPathCustomize, "UseClientAccesskeys"))
             Assert.Equal("Tradeshow", Registry.CurrentUser.OpenSubKey(SAPGUI.cRegPathAppearance).GetValue("Theme"))
             Assert.NotNull(Registry.CurrentUser.OpenSubKey(SAPGUI.cRegPathAppearance).GetValue("Sound"))
             Dim lines As String() = File.ReadAllLines(log)

@@ -38,6 +38,14 @@ Module TestHelpers
         Return parent.Controls.Find(name, True)(0)
     End Function
 
+    Function RegistryValue(ByVal keyPath As String, ByVal name As String) As Object
+        Return Microsoft.Win32.Registry.CurrentUser.OpenSubKey(keyPath).GetValue(name)
+    End Function
+
+    Sub SetRegistryValue(ByVal keyPath As String, ByVal name As String, ByVal value As Object)
+        Microsoft.Win32.Registry.CurrentUser.CreateSubKey(keyPath).SetValue(name, value)
+    End Sub
+
     Function NewTempDir() As String
         Dim d As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
         Directory.CreateDirectory(d)
