@@ -6,6 +6,9 @@
 #   FOLDER/lib             libuser32.so (stubs/user32.c), on LD_LIBRARY_PATH
 #   FOLDER/windows.txt     USER32_WINDOWS: open client windows (stubs/client-session.sh)
 #   FOLDER/messages.log    USER32_MESSAGES: messages the program posts
+#   FOLDER/installcheck.log  INSTALLCHECK_LOG: a line each time the installation check starts
+# The installation-check tool (install-check.sh) goes to /SAP/SapSetup/setup/NwCheckWorkstation.exe
+# when this may write there: Mono's Program Files folder is "", so the program looks there.
 # SystemRoot is stubs/Windows, MONO_IOMAP=all lets the program's backslash paths resolve.
 standins_src=$(cd "$(dirname "${BASH_SOURCE[0]}")" && pwd)
 standins_dir=$(mkdir -p "$1" && cd "$1" && pwd)
@@ -19,10 +22,13 @@ cat > "$standins_dir/registry/LocalMachine/software/sap/sap shared/values.xml" <
 type="string">$standins_dir/SapDest</value>
 </values>
 XML
-touch "$standins_dir/windows.txt" "$standins_dir/messages.log"
+mkdir -p /SAP/SapSetup/setup 2>/dev/null &&
+  cp "$standins_src/install-check.sh" /SAP/SapSetup/setup/NwCheckWorkstation.exe 2>/dev/null || true
+touch "$standins_dir/windows.txt" "$standins_dir/messages.log" "$standins_dir/installcheck.log"
 export MONO_REGISTRY_PATH="$standins_dir/registry"
 export MONO_IOMAP=all
 export SystemRoot="$standins_src/Windows"
 export LD_LIBRARY_PATH="$standins_dir/lib${LD_LIBRARY_PATH:+:$LD_LIBRARY_PATH}"
 export USER32_WINDOWS="$standins_dir/windows.txt"
 export USER32_MESSAGES="$standins_dir/messages.log"
+export INSTALLCHECK_LOG="$standins_dir/installcheck.log"

@@ -7,14 +7,23 @@ Imports Microsoft.Win32
 Public Class StandInJobsTests
 
     <Fact>
-    Sub SystemInformationShowsTheClientRelease()
+    Sub SystemInformationShowsTheClientReleaseAndStartsTheCheck()
+        Dim log As String = Environment.GetEnvironmentVariable("INSTALLCHECK_LOG")
         Dim f As Form1 = ShowMainForm()
         Try
             Dim info As String = FindControl(SelectNode(f, "System Information"), "LabelInfo").Text
             Assert.Contains("SAP GUI Release: 7.40", info)
             Assert.Contains("SAP GUI Patch Level: 5", info)
             Assert.Contains("Company: Front-End Client Stand-in", info)
-            Assert.False(FindControl(f.panelMain, "LinkCheckWorkstation").Enabled)
+            Dim link As LinkLabel = CType(FindControl(f.panelMain, "LinkCheckWorkstation"), LinkLabel)
+            Assert.True(link.Enabled)
+            Dim before As Integer = File.ReadAllLines(log).Length
+            GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))})
+            For i As Integer = 1 To 50
+                If File.ReadAllLines(log).Length > before Then Exit For
+                Threading.Thread.Sleep(100)
+            Next
+            Assert.Equal(before + 1, File.ReadAllLines(log).Length)
         Finally
             f.Close()
         End Try
