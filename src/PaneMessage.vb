@@ -94,14 +94,19 @@ Public Class PaneMessage
 
         sPath = SAPGUI.GetInstallDir() & "\sapfront.dll"
 
-        ' This needs sapfront.dll in the SAP GUI install folder, because GetVersionInfo throws
-        ' FileNotFoundException when the file is missing.
-        Dim fi As FileVersionInfo = FileVersionInfo.GetVersionInfo(sPath)
-        sLanguageText = mytexts.GetLanguageText("GUIRelease") & " " & SAPGUI.FormatReleaseInfo(fi.FileMajorPart) & ControlChars.CrLf & ControlChars.CrLf
-        ' The build part of the file version is shown as the patch level, and each entry is
-        ' followed by a blank line.
-        sLanguageText = sLanguageText & mytexts.GetLanguageText("GUIPatchLevel") & " " & fi.FileBuildPart & ControlChars.CrLf & ControlChars.CrLf
-        sLanguageText = sLanguageText & mytexts.GetLanguageText("Company") & " " & fi.CompanyName & ControlChars.CrLf & ControlChars.CrLf
+        ' A warning or error message stays above the details; the success message is only the
+        ' release label that the first line repeats. The release lines need sapfront.dll in the
+        ' SAP GUI install folder, since GetVersionInfo throws FileNotFoundException without it.
+        sLanguageText = ""
+        If mystate <> SeverityState.ssSuccess Then sLanguageText = LabelInfo.Text & ControlChars.CrLf & ControlChars.CrLf
+        If IO.File.Exists(sPath) Then
+            Dim fi As FileVersionInfo = FileVersionInfo.GetVersionInfo(sPath)
+            sLanguageText = sLanguageText & mytexts.GetLanguageText("GUIRelease") & " " & SAPGUI.FormatReleaseInfo(fi.FileMajorPart) & ControlChars.CrLf & ControlChars.CrLf
+            ' The build part of the file version is shown as the patch level, and each entry is
+            ' followed by a blank line.
+            sLanguageText = sLanguageText & mytexts.GetLanguageText("GUIPatchLevel") & " " & fi.FileBuildPart & ControlChars.CrLf & ControlChars.CrLf
+            sLanguageText = sLanguageText & mytexts.GetLanguageText("Company") & " " & fi.CompanyName & ControlChars.CrLf & ControlChars.CrLf
+        End If
         sLanguageText = sLanguageText & mytexts.GetLanguageText("OS") & " " & SAPGUI.GetOSVersionInfo() & ControlChars.CrLf & ControlChars.CrLf
         LabelInfo.Text = sLanguageText
 

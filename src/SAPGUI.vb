@@ -270,7 +270,8 @@ Public Class SAPGUI
     Public Shared Function IsInstalled() As Boolean
         Dim t As String
         t = GetInstallDir()
-        If Len(t) Then Return True
+        ' ".." is GetInstallDir's answer when no installation is registered.
+        If Len(t) > 0 And t <> ".." Then Return True
         Return False
     End Function
 
@@ -278,6 +279,7 @@ Public Class SAPGUI
         Dim sapreg As Microsoft.Win32.RegistryKey
         Dim Tmp As Object
         sapreg = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\SAP\SAPGUI Front\SAP Frontend Server\LocalData")
+        If sapreg Is Nothing Then Return ""
         Tmp = sapreg.GetValue("DataPath", "")
         If Tmp = Nothing Then Return ""
         Return Tmp

@@ -29,6 +29,31 @@ Public Class StandInJobsTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Without a registered installation the System Information pane shows that message and the
+    ''' operating system, and no release.
+    ''' </summary>
+    <Fact>
+    Sub WithoutAnInstallationSystemInformationSaysSo()
+        Dim destDir As Object = Registry.LocalMachine.OpenSubKey("SOFTWARE\SAP\SAP Shared").GetValue("SapDestDir")
+        Registry.LocalMachine.DeleteSubKeyTree("SOFTWARE\SAP\SAP Shared")
+        Try
+            Assert.False(SAPGUI.IsInstalled())
+            Assert.Equal("", SAPGUI.GetLocaldatdaDir())
+            Dim f As Form1 = ShowMainForm()
+            Try
+                Dim info As String = FindControl(SelectNode(f, "System Information"), "LabelInfo").Text
+                Assert.StartsWith("No SAP GUI has been installed on this machine.", info)
+                Assert.Contains("Operating System: ", info)
+                Assert.DoesNotContain("SAP GUI Release: ", info)
+            Finally
+                f.Close()
+            End Try
+        Finally
+            Registry.LocalMachine.CreateSubKey("SOFTWARE\SAP\SAP Shared").SetValue("SapDestDir", destDir)
+        End Try
+    End Sub
+
     <Fact>
     Sub EveryThemeWrittenReadsBack()
         Registry.CurrentUser.CreateSubKey(SAPGUI.cRegPathAppearance).Close()
