@@ -279,8 +279,8 @@ Public Class CSAPGuiSettingsCustomize
     End Sub
 
     ''' <summary>
-    ''' Overwrites r with the defaults and writes them at once. backup is untouched, so RevertValues
-    ''' can still bring back the values read before.
+    ''' Overwrites r with the defaults and writes them at once, the font face names included. backup
+    ''' is untouched, so RevertValues can still bring back the values read before.
     ''' </summary>
     Public Sub RestoreFactoryDefaults() Implements ISettings.RestoreFactoryDefaults
         r.bSymbolsAsLetters = Cu.bSymbolsAsLettersFactoryDefault
@@ -319,12 +319,28 @@ Public Class CSAPGuiSettingsCustomize
         r.bBubbleOnTab = Cu.bBubbleOnTabFactoryDefault
         r.nBubbleDelay = Cu.bBubbleDelayFactoryDefault
         ApplyValues()
+        ApplyFontFacenames()
     End Sub
 
     Public Sub RevertValues() Implements ISettings.RevertValues
         ' Puts back the state from the last completed ReadValues and writes it to the registry.
         r = backup
         ApplyValues()
+        ApplyFontFacenames()
+    End Sub
+
+    ''' <summary>
+    ''' Writes the four font face names of r. Font Settings writes the face names itself when a font
+    ''' changes, so ApplyValues leaves them alone and only a factory reset or a revert puts r's names
+    ''' back.
+    ''' </summary>
+    Private Sub ApplyFontFacenames()
+        Dim objKey As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\SAP\SAPGui Front\SAP Frontend Server\Customize")
+        objKey.SetValue("Font.Facename", r.sFontFacename)
+        objKey.SetValue("Prop.Facename", r.sFontPropFacename)
+        objKey.SetValue("CustomFont.Facename", r.sCustomFontFacename)
+        objKey.SetValue("CustomProp.Facename", r.sCustomFontPropFacename)
+        objKey.Close()
     End Sub
 
 End Class

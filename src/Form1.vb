@@ -382,6 +382,7 @@ Partial Public Class Form1
 
     Private Sub MenuItemRevertTweak_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemRevertTweak.Click
         m_allSettings.RevertValues()
+        UpdateCurrentView()
     End Sub
 
     Private Sub ToolStripMenuItemRevertLast_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItemRevertLast.Click
@@ -396,6 +397,7 @@ Partial Public Class Form1
 
     Private Sub MenuItemResetFactory_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemResetFactory.Click
         m_allSettings.RestoreFactoryDefaults()
+        UpdateCurrentView()
     End Sub
 
     Private Sub ToolStripMenuItemResetFactory_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItemResetFactory.Click

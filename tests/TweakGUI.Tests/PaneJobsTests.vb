@@ -86,13 +86,14 @@ Public Class PaneJobsTests
     End Sub
 
     ''' <summary>
-    ''' Reset brings back what was read at start, the sounds included, after other values were
-    ''' applied.
+    ''' Reset brings back what was read at start, the sounds and font names included, after other
+    ''' values were applied; File > Revert Tweak rebuilds the pane shown.
     ''' </summary>
     <Fact>
     Sub RevertBringsBackTheValuesRead()
         SAPGUI.SetCurrentTheme("Enjoy")
         SetRegistryValue(SAPGUI.cRegPathCustomize, "UseClientAccesskeys", 0)
+        SetRegistryValue(SAPGUI.cRegPathCustomize, "Prop.Facename", "Verdana")
         SetRegistryValue(SAPGUI.cRegPathCustomize, "BeepError", 1)
         SetRegistryValue(SAPGUI.cRegPathAppearance, "Sound", "On")
         Dim f As Form1 = ShowMainForm()
@@ -101,12 +102,17 @@ Public Class PaneJobsTests
             CType(SelectNode(f, "Theme Selection"), PaneThemes1).lvMenu.Items(4).Selected = True
             f.DoApply()
             Assert.Equal("Tradeshow", SAPGUI.GetCurrentTheme())
+            SetRegistryValue(SAPGUI.cRegPathCustomize, "Prop.Facename", "Tahoma")
             f.ButtonReset.PerformClick()
             Assert.Equal(0, RegistryValue(SAPGUI.cRegPathCustomize, "UseClientAccesskeys"))
+            Assert.Equal("Verdana", RegistryValue(SAPGUI.cRegPathCustomize, "Prop.Facename"))
             Assert.Equal("Enjoy", SAPGUI.GetCurrentTheme())
             f.DoApply()
             Assert.Equal("On", RegistryValue(SAPGUI.cRegPathAppearance, "Sound"))
             Assert.Equal(1, RegistryValue(SAPGUI.cRegPathCustomize, "BeepError"))
+            CType(SelectNode(f, "Keyboard Settings"), PaneAcc2).ckAccesskeys.Checked = True
+            f.MenuItemRevertTweak.PerformClick()
+            Assert.False(CType(f.panelMain.Controls(0), PaneAcc2).ckAccesskeys.Checked)
         Finally
             f.Close()
         End Try
@@ -118,10 +124,14 @@ Public Class PaneJobsTests
         SetRegistryValue(SAPGUI.cRegPathCustomize, "UseClientAccesskeys", 1)
         SetRegistryValue(SAPGUI.cRegPathCustomize, "BeepError", 1)
         SetRegistryValue(SAPGUI.cRegPathAppearance, "Sound", "Off")
+        SetRegistryValue(SAPGUI.cRegPathCustomize, "Font.Facename", "Courier")
         Dim f As Form1 = ShowMainForm()
         Try
+            Assert.True(CType(SelectNode(f, "Keyboard Settings"), PaneAcc2).ckAccesskeys.Checked)
             f.MenuItemResetFactory.PerformClick()
+            Assert.False(CType(f.panelMain.Controls(0), PaneAcc2).ckAccesskeys.Checked)
             Assert.Equal(0, RegistryValue(SAPGUI.cRegPathCustomize, "UseClientAccesskeys"))
+            Assert.Equal("Arial Monospaced for SAP", RegistryValue(SAPGUI.cRegPathCustomize, "Font.Facename"))
             Assert.Equal("Enjoy", SAPGUI.GetCurrentTheme())
             Assert.Equal(1, RegistryValue(SAPGUI.cRegPathCustomize, "BeepError"))
             f.DoApply()
