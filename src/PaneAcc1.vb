@@ -99,8 +99,8 @@ Public Class PaneAcc1
             GetFontSizeRounded = varSize.ToString
         Else
             'There is a difference: is it filled?
-            If varRoundedSize > 0.5 Then
-                'Absolutely, so round up
+            If varRoundedSize >= 0.5 Then
+                'Absolutely, or a half that CInt rounded down to even (10.5 gives 10), so round up
                 GetFontSizeRounded = (CInt(varSize) + 1).ToString
             Else
                 ' Negative differences also land here, so 10.75 returns CInt(10.75), which is
@@ -158,6 +158,8 @@ Public Class PaneAcc1
         Else
             btFontDialogFF.Enabled = False
             btFontDialogPF.Enabled = False
+            btRevertFF.Enabled = False
+            btRevertPF.Enabled = False
             ' This must run before the theme message below, because populateFontInfo calls
             ' ShowWarningInfo itself and would replace or hide that message.
             populateFontInfo()

@@ -61,7 +61,7 @@ Public Class RulesTests
             Dim pane As PaneAcc1 = CType(SelectNode(f, "Font Settings"), PaneAcc1)
             Assert.True(pane.lbMessage.Visible)
             Assert.StartsWith("Current settings may lead to cluttered screen output", pane.lbMessage.Text)
-            Assert.Equal({"11", "10", "12"}, {pane.GetFontSizeRounded(10.75F), pane.GetFontSizeRounded(10.25F), pane.GetFontSizeRounded(12.0F)})
+            Assert.Equal({"11", "10", "12", "11"}, {pane.GetFontSizeRounded(10.75F), pane.GetFontSizeRounded(10.25F), pane.GetFontSizeRounded(12.0F), pane.GetFontSizeRounded(10.5F)})
 
             Registry.CurrentUser.CreateSubKey(SAPGUI.cRegPathCustomize).SetValue("Prop.Size", 12)
             SelectNode(f, "Visual Design")
@@ -76,6 +76,7 @@ Public Class RulesTests
             SelectNode(f, "Visual Design")
             pane = CType(SelectNode(f, "Font Settings"), PaneAcc1)
             Assert.False(pane.btFontDialogPF.Enabled)
+            Assert.False(pane.btRevertPF.Enabled)
             Assert.StartsWith("Font settings can only be changed when using", pane.lbMessage.Text)
         Finally
             f.Close()
@@ -88,7 +89,7 @@ Public Class RulesTests
     ''' </summary>
     <Fact>
     Sub RestoreDefaultFontReachesTheThemeFiles()
-        SAPGUI.SetCurrentTheme("Enjoy")
+        SAPGUI.SetCurrentTheme("System Dependent")
         For Each theme As String In {"Enjoy", "Tradeshow", "Streamline", "HighCont"}
             File.WriteAllText(SAPGUI.GetInstallDir() & "\themes\" & theme & "\theme.xml",
                 "<DefaultTheme><Fonts><Var><Facename>Verdana</Facename><Size>10</Size></Var><Fix><Facename>Courier</Facename><Size>10</Size></Fix></Fonts></DefaultTheme>")
@@ -96,8 +97,8 @@ Public Class RulesTests
         Dim f As Form1 = ShowMainForm()
         Try
             Dim pane As PaneAcc1 = CType(SelectNode(f, "Font Settings"), PaneAcc1)
-            Assert.EndsWith(", 10", pane.TextFontNamePF.Text)
             pane.btRevertPF.PerformClick()
+            SAPGUI.SetCurrentTheme("Enjoy")
             SelectNode(f, "Visual Design")
             pane = CType(SelectNode(f, "Font Settings"), PaneAcc1)
             Assert.Equal(New Drawing.Font("Arial", 12).Name & ", 12", pane.TextFontNamePF.Text)
