@@ -155,6 +155,7 @@ Public Class CSAPGuiSettingsListColors
             workingSet.Add(GetRegistryBasedListColor("InverseText" & l_counter), "InverseText" & l_counter)
         Next l_counter
         ' Backup!
+        backupSet.Clear()
         For l_counter = 1 To workingSet.Count
             ' Copied without keys, so the backup can only be read by position, 1 to 54.
             backupSet.Add(workingSet.Item(l_counter))
@@ -168,17 +169,27 @@ Public Class CSAPGuiSettingsListColors
         workingSet.Clear()
         ' Restore 
         For l_counter = 1 To backupSet.Count
-            workingSet.Add(backupSet.Item(l_counter))
+            workingSet.Add(backupSet.Item(l_counter), GetColorName(l_counter))
         Next l_counter
     End Sub
 
     Public Sub RestoreFactoryDefaults() Implements ISettings.RestoreFactoryDefaults
         Dim l_counter As Integer
         ' Reset Working Set
+        workingSet.Clear()
         For l_counter = 1 To factoryDefaultColors.Count
-            workingSet.Add(factoryDefaultColors.Item(l_counter))
+            workingSet.Add(SAPGUI.GetColorByString(GetDefaultColor(GetColorName(l_counter))), GetColorName(l_counter))
         Next l_counter
     End Sub
+
+    ''' <summary>
+    ''' The key of workingSet's entry at a position, 1 to 54, in the group order of ReadValues: 1
+    ''' gives "NormalColor1", 10 gives "NormalText1".
+    ''' </summary>
+    Private Function GetColorName(ByVal position As Integer) As String
+        Dim groups() As String = {"NormalColor", "NormalText", "IntensiveColor", "IntensiveText", "InverseColor", "InverseText"}
+        Return groups((position - 1) \ 9) & ((position - 1) Mod 9 + 1)
+    End Function
 
     ''' <summary>
     ''' Writes all 54 entries to the current user's Palette key. When that key does not exist,

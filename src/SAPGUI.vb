@@ -902,9 +902,9 @@ Public Class SAPGUI
         Dim tmp() As String = New String(4) {}
         tmp(0) = colValue.R    ' r
         tmp(1) = " "
-        tmp(2) = colValue.B    ' b
+        tmp(2) = colValue.G    ' g
         tmp(3) = " "
-        tmp(4) = colValue.G    ' g
+        tmp(4) = colValue.B    ' b
         Return String.Concat(tmp)
     End Function
 

@@ -2,7 +2,8 @@ Imports System.IO
 Imports Microsoft.Win32
 
 ''' <summary>
-''' The rules that the jobs rest on: theme decoding, release format, font sizes and theme files.
+''' The rules that the jobs rest on: theme decoding, release format, font sizes, theme files and
+''' palette colors.
 ''' </summary>
 Public Class RulesTests
 
@@ -106,6 +107,23 @@ Public Class RulesTests
         Finally
             f.Close()
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' The palette colors read back as written, revert by name after a second read, and reset to
+    ''' the factory colors in their own places.
+    ''' </summary>
+    <Fact>
+    Sub PaletteColorsRevertAndResetByName()
+        Registry.CurrentUser.CreateSubKey(SAPGUI.cRegPathGuiColors).SetValue("NormalColor1", "10 20 30")
+        Dim colors As New CSAPGuiSettingsListColors
+        colors.ReadValues()
+        colors.RevertValues()
+        colors.ApplyValues()
+        Assert.Equal("10 20 30", RegistryValue(SAPGUI.cRegPathGuiColors, "NormalColor1"))
+        colors.RestoreFactoryDefaults()
+        colors.ApplyValues()
+        Assert.Equal({"171 199 222", "0 0 255"}, {RegistryValue(SAPGUI.cRegPathGuiColors, "NormalColor1"), RegistryValue(SAPGUI.cRegPathGuiColors, "InverseText1")})
     End Sub
 
 End Class
