@@ -200,7 +200,7 @@ Module texts
                     End If
                     ' The key is "collection.textid", for example "Globals.Theme".
                     s.WriteLine("   <lo tK=""" & item.id & "." & _item.id & """ maxL=""" & maxLen & """>")
-                    s.WriteLine("    <loC>" & _item.text & "</loC>")
+                    s.WriteLine("    <loC>" & System.Security.SecurityElement.Escape(_item.text) & "</loC>")
                     s.WriteLine("   </lo>")
                 Next l
                 s.WriteLine("  </loGrp>")
@@ -220,8 +220,9 @@ Module texts
     ''' stay in textBlocks.
     ''' </summary>
     Public Sub LoadLanguageTexts(ByVal filename As String)
+        Dim s As IO.StreamReader = Nothing
         Try
-            Dim s As New IO.StreamReader(filename)
+            s = New IO.StreamReader(filename)
             Dim line As String
             Dim item As CTextCollection
             Dim itemID As String
@@ -257,6 +258,7 @@ Module texts
                 textBlocks.Add(item)
             End If
         Catch e As Exception
+            If Not IsNothing(s) Then s.Close()
             InitializeTexts()
         End Try
 

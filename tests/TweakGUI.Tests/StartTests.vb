@@ -31,6 +31,7 @@ Public Class StartTests
         Dim slimFile As String = Path.Combine(dir, "SAPTweakGui-EN.slim.xml")
         Assert.True(RunProgram("/design", dir, Function() File.Exists(slimFile) AndAlso ReadShared(slimFile).TrimEnd().EndsWith("</slim>")))
         Assert.Contains("<lo tK=""PaneSound1.Title"" maxL=""28"">", File.ReadAllText(slimFile))
+        Assert.Contains("<loC>&amp;OK</loC>", Xml.Linq.XDocument.Load(slimFile).ToString())
 
         Dim en As String = File.ReadAllText(Path.Combine(dir, "SAPTweakGui-EN.txt"))
         Assert.Contains("AppTitle:=Tweak SAP GUI", en)
