@@ -720,6 +720,8 @@ Public Class SAPGUI
                     'save fonts in theme file
                     Dim text As String
                     Dim tnode As System.Xml.XmlNode
+                    ' High Contrast lives in the HighCont folder, as in GetThemeFonts.
+                    If themeName = "High Contrast Theme" Then themeName = "HighCont"
                     text = GetInstallDir() + "\themes\" + themeName + "\theme.xml"
                     Dim doc As New Xml.XmlDocument
                     ' The file must contain all four font nodes; a missing node makes the
@@ -812,6 +814,8 @@ Public Class SAPGUI
                 doc.Save(text)
             Catch ex As System.IO.DirectoryNotFoundException
                 MsgBox("Themes file '" & text & "' not installed on this machine", MsgBoxStyle.Critical)
+            Catch ex As System.IO.FileNotFoundException
+                MsgBox("Themes file '" & text & "' not installed on this machine", MsgBoxStyle.Critical)
             End Try
         End If
     End Sub
@@ -877,6 +881,8 @@ Public Class SAPGUI
                         tnode = doc.SelectSingleNode("/DefaultTheme/Fonts/Fix/Facename")
                         FixName = tnode.InnerText
                     Catch ex As System.IO.DirectoryNotFoundException
+                        MsgBox("Themes file '" & text & "' not installed on this machine", MsgBoxStyle.Critical)
+                    Catch ex As System.IO.FileNotFoundException
                         MsgBox("Themes file '" & text & "' not installed on this machine", MsgBoxStyle.Critical)
                     End Try
             End Select

@@ -98,7 +98,8 @@ Public Class StandInJobsTests
         key.SetValue("Font.Size", 13)
         key.Close()
         File.WriteAllText(SAPGUI.GetInstallDir() & "\themes\HighCont\theme.xml",
-            "<DefaultTheme><Fonts><Var><Facename>Tahoma</Facename><Size>14</Size></Var><Fix><Facename>Lucida</Facename><Size>8</Size></Fix></Fonts></DefaultTheme>")
+            "<DefaultTheme><Fonts><Var><Facename>Arial</Facename><Size>9</Size></Var><Fix><Facename>Courier</Facename><Size>9</Size></Fix></Fonts></DefaultTheme>")
+        SAPGUI.SetThemeSpecificFonts("High Contrast Theme", "Lucida", 8, "Tahoma", 14)
         For Each theme As String In {"Classic", "System Dependent", "High Contrast Theme"}
             Dim fixName As String = "", varName As String = "", fixSize As Integer, varSize As Integer, fixBold As Boolean, varBold As Boolean
             SAPGUI.GetThemeFonts(theme, fixName, fixSize, fixBold, varName, varSize, varBold)
