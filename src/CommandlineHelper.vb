@@ -75,10 +75,9 @@ Public Class CommandlineHelper
         ' Collection indexes start at 1, so this is the first token, the executable.
         executableFilename = CStr(args(1))
         If (executableFilename.LastIndexOf("\") > 0) Then
-            ' Mid is 1-based, so starting at 2 skips the opening quote, and the length keeps the
-            ' last backslash. For "C:\App\x.exe" with its quotes, the last backslash is at index 7
-            ' and the result is C:\App\.
-            startupDirectory = Mid(executableFilename, 2, executableFilename.LastIndexOf("\"))
+            ' The folder keeps the last backslash, and an opening quote is dropped. "C:\App\x.exe"
+            ' with or without its quotes gives C:\App\.
+            startupDirectory = Left(executableFilename, executableFilename.LastIndexOf("\") + 1).TrimStart(""""c)
         Else
             ' Both branches end the folder with a backslash.
             startupDirectory = workDirectory & "\"

@@ -103,8 +103,9 @@ Public Class PaneSound1
     End Sub
 
     Private Sub PreviewSoundEntity()
-        ' An index with no case plays nothing.
-        Select Case currentSound
+        ' An index with no case plays nothing. The list has no row for case 1, so each row after
+        ' the first plays the case after its index.
+        Select Case If(currentSound > 0, currentSound + 1, 0)
             Case 0 ' start nav windows
                 Sound.PlayWaveSystem("Windows XP Start.wav")
 
@@ -112,7 +113,7 @@ Public Class PaneSound1
                 Sound.PlayWaveResource("sapsnd03.wav")
 
             Case 2 ' menu nav sap
-                Sound.PlayWaveResource(".wav")
+                Sound.PlayWaveResource("sapsnd03.wav")
 
             Case 3 ' info
                 Sound.PlayWaveResource("sapmsg.wav")

@@ -77,8 +77,8 @@ Public Class SAPGUI
 
     Declare Function IsThemeActive Lib "UxTheme.dll" () As Boolean
 
-    <DllImport("kernel32.dll", EntryPoint:="IsWow64Process", SetLastError:=True, CallingConvention:=CallingConvention.ThisCall)>
-    Public Shared Function IsWow64Process(ByVal hProcess As Long, ByRef Wow64Process As Boolean) As Long
+    <DllImport("kernel32.dll", EntryPoint:="IsWow64Process", SetLastError:=True)>
+    Public Shared Function IsWow64Process(ByVal hProcess As IntPtr, ByRef Wow64Process As Boolean) As Integer
     End Function
 
     Public Shared Function IsXPThemeActive() As Boolean
@@ -183,7 +183,7 @@ Public Class SAPGUI
             ' Indicates if the process is running under Wow64 or not
             ' WOW (Windows on Windows) allows 32-bit Windows-based 
             ' applications to run on 64-bit Windows.
-            If IsWow64Process(MeProcess.Id, Is64bit_) <> 0 Then
+            If IsWow64Process(MeProcess.Handle, Is64bit_) <> 0 Then
                 'Process is running under Wow64
                 Return Is64bit_
             Else
