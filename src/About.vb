@@ -36,6 +36,7 @@ Public Class About
         Me.LabelInfo.Text = mytexts.getLanguageText("LabelInfo")
         Me.VersionInfo.Text = mytexts.getLanguageText("VersionInfo")
         Me.ButtonOK.Text = mytexts.getLanguageText("ButtonOK")
+        MyBase.OnLoad(e)
     End Sub
 
 

@@ -51,6 +51,11 @@ Public Class CSAPGuiSettingsSounds
         Else
             objKey.SetValue(cSound, "Off")
         End If
+        If workingSet.Active = True Then
+            objKey.SetValue(cActive, "On")
+        Else
+            objKey.SetValue(cActive, "Off")
+        End If
         objKey.Close()
 
         objKey = Registry.CurrentUser.CreateSubKey("Software\SAP\SAPGui Front\SAP Frontend Server\Customize")

@@ -164,12 +164,12 @@ Partial Public Class Form1
         pni = New CPaneInfo(3, "PaneThemes1", 10)
         pni.treenode = New TreeNode(pni.langText, pni.icon, pni.iconSelected)
         pni.treenode.Tag = pni
-        m_paneList.Add(pi)
+        m_paneList.Add(pni)
         pi.treenode.Nodes.Add(pni.treenode)
         pni = New CPaneInfo(10, "PaneAcc1", 4)
         pni.treenode = New TreeNode(pni.langText, pni.icon, pni.iconSelected)
         pni.treenode.Tag = pni
-        m_paneList.Add(pi)
+        m_paneList.Add(pni)
         pi.treenode.Nodes.Add(pni.treenode)
         'choose the text appearance
         pi = New CPaneInfo(9, "PaneAccOverview", 7)
@@ -180,12 +180,12 @@ Partial Public Class Form1
         pni = New CPaneInfo(11, "PaneAcc2", 6)
         pni.treenode = New TreeNode(pni.langText, pni.icon, pni.iconSelected)
         pni.treenode.Tag = pni
-        m_paneList.Add(pi)
+        m_paneList.Add(pni)
         pi.treenode.Nodes.Add(pni.treenode)
         pni = New CPaneInfo(12, "PaneAcc3", 7)
         pni.treenode = New TreeNode(pni.langText, pni.icon, pni.iconSelected)
         pni.treenode.Tag = pni
-        m_paneList.Add(pi)
+        m_paneList.Add(pni)
         pi.treenode.Nodes.Add(pni.treenode)
         'sound
         pni = New CPaneInfo(8, "PaneSound1", 9)
@@ -432,6 +432,7 @@ Partial Public Class Form1
             ' If the file is missing or unreadable, image stays Nothing and the picture box is
             ' cleared instead of an error being raised.
             On Error Resume Next
+            If Not IsNothing(Me.picPreview.Image) Then Me.picPreview.Image.Dispose()
             image = System.Drawing.Image.FromFile(Me.preview.picture)
             Me.picPreview.Image = image
         End If

@@ -196,6 +196,7 @@ Public Class PaneAcc1
         ' mytexts.
         Me.SetLanguageTexts()
         Me.GetSettings()
+        MyBase.OnLoad(e)
     End Sub
 
     Private Sub btFontDialogPF_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btFontDialogPF.Click

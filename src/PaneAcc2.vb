@@ -103,6 +103,7 @@ Public Class PaneAcc2
         mytexts = texts.GetCollection(Me.Name)
         SetLanguageTexts()
         UpdateForm()
+        MyBase.OnLoad(e)
     End Sub
 
     ''' <summary>

@@ -132,6 +132,7 @@ Public Class PaneAcc3
         ' UpdateForm must run after mytexts is assigned. Setting Checked there raises the
         ' CheckedChanged handlers, and some of them call the preview helpers, which read mytexts.
         UpdateForm()
+        MyBase.OnLoad(e)
     End Sub
 
     Private Sub verifySettings()

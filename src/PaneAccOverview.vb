@@ -37,6 +37,7 @@ Public Class PaneAccOverview
         & mytexts.GetLanguageText("LabelInfo2") & vbCrLf & vbCrLf _
         & mytexts.GetLanguageText("LabelInfo3")
 
+        MyBase.OnLoad(e)
     End Sub
 
     Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)

@@ -120,7 +120,7 @@ Public Class PaneMessage
             LinkCheckWorkstation.Enabled = False
         End If
 
-
+        MyBase.OnLoad(e)
     End Sub
 
     ''' <summary>

@@ -61,6 +61,7 @@ Public Class PaneSound1
         End With
 
         UpdateForm()
+        MyBase.OnLoad(e)
     End Sub
 
     Private Sub UpdateForm()

@@ -91,6 +91,7 @@ Public Class PaneThemes1
         If True Or (String.Compare(SAPGUI.GetDomain(), "SAP_ALL", True) = 0) Then lv.Items.Add("nova", mytexts.GetLanguageText("NovaTheme"), 7)
 
         UpdateForm()
+        MyBase.OnLoad(e)
     End Sub
 
     Private Sub UpdateForm()

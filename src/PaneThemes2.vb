@@ -99,6 +99,7 @@ Public Class PaneThemes2
         Next
         Dim installdir As String = SAPGUI.GetInstallDir()
         Dim localdatdadir As String = SAPGUI.GetLocaldatdaDir()
+        MyBase.OnLoad(e)
     End Sub
 
     ''' <summary>

@@ -30,6 +30,7 @@ Public Class PaneThemesOverview
         title.Text = mytexts.GetLanguageText("Title")
         titleInfo.Text = mytexts.GetLanguageText("TitleInfo")
         LabelInfo.Text = mytexts.GetLanguageText("LabelInfo")
+        MyBase.OnLoad(e)
     End Sub
 
     Private Sub PaneAccPage1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PaneAccPage1.Paint

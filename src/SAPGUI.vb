@@ -228,6 +228,7 @@ Public Class SAPGUI
                 Exit Function
             Else
                 tmp = reg.GetValue("SapDestDir", "")
+                reg.Close()
                 If tmp Is Nothing Then
                     GetInstallDir = ".."
                     Exit Function
@@ -242,6 +243,7 @@ Public Class SAPGUI
 
         Else
             tmp = reg.GetValue("SapDestDir", "")
+            reg.Close()
             If tmp Is Nothing Then
                 GetInstallDir = ".."
                 Exit Function
@@ -478,6 +480,7 @@ Public Class SAPGUI
             ' check UseNovaDesign flag in order to secure that select Nova theme means also activating nova design
             IsNovaDesignActivated = IsNewVisualDesignActivated()
             UseSMCRendering = regkey.GetValue("UseSMCRendering", 0, Microsoft.Win32.RegistryValueOptions.None)
+            regkey.Close()
             ' A nonzero UseSMCRendering with the new design forces the System Dependent branch
             ' below, so Nova is returned whatever Theme holds.
             If IsNovaDesignActivated And UseSMCRendering <> 0 Then ctheme = "System Dependent"
@@ -653,8 +656,10 @@ Public Class SAPGUI
                     ' Themes are added without a key, so the collection keeps them in subkey order
                     ' and does not detect duplicates.
                     coll.Add(newTheme)
+                    tmpkey.Close()
                 End If
             Next
+            regkey.Close()
         End If
     End Sub
 
@@ -690,9 +695,11 @@ Public Class SAPGUI
                             newColor = New CSAPThemeColor(container, csubkey(j))
                             colors.Add(newColor)
                         Next
+                        tmpkey.Close()
                     End If
                 Next
             End If
+            regkey.Close()
         End If
     End Sub
 
