@@ -90,7 +90,7 @@ Public Class RulesTests
     ''' </summary>
     <Fact>
     Sub RestoreDefaultFontReachesTheThemeFiles()
-        SAPGUI.SetCurrentTheme("System Dependent")
+        SAPGUI.SetCurrentTheme("Enjoy")
         For Each theme As String In {"Enjoy", "Tradeshow", "Streamline", "HighCont"}
             File.WriteAllText(SAPGUI.GetInstallDir() & "\themes\" & theme & "\theme.xml",
                 "<DefaultTheme><Fonts><Var><Facename>Verdana</Facename><Size>10</Size></Var><Fix><Facename>Courier</Facename><Size>10</Size></Fix></Fonts></DefaultTheme>")
@@ -98,6 +98,11 @@ Public Class RulesTests
         Dim f As Form1 = ShowMainForm()
         Try
             Dim pane As PaneAcc1 = CType(SelectNode(f, "Font Settings"), PaneAcc1)
+            Assert.EndsWith(", 10", pane.TextFontNamePF.Text)
+            ' Restore Default Font works only where fonts may change, and it still writes every theme file.
+            SAPGUI.SetCurrentTheme("System Dependent")
+            SelectNode(f, "Visual Design")
+            pane = CType(SelectNode(f, "Font Settings"), PaneAcc1)
             pane.btRevertPF.PerformClick()
             SAPGUI.SetCurrentTheme("Enjoy")
             SelectNode(f, "Visual Design")
