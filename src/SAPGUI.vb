@@ -362,7 +362,7 @@ Public Class SAPGUI
 
         ' When no saplogon.ini is found, the collection is left unchanged.
         If fname <> Nothing Then
-            Dim src As New System.IO.StreamReader(fname)
+            Dim src As New System.IO.StringReader(System.IO.File.ReadAllText(fname))
 
             iniline = src.ReadLine()
             While Not iniline Is Nothing
