@@ -98,7 +98,7 @@ Public Class PaneThemes2
             listcolors(i - 1) = New CListColorItem(i, mySettings)
         Next
         Dim installdir As String = SAPGUI.GetInstallDir()
-        Dim localdatdadir As String = SAPGUI.GetLocaldatdaDir()
+        Dim localDataDir As String = SAPGUI.GetLocalDataDir()
         MyBase.OnLoad(e)
     End Sub
 

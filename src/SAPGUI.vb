@@ -70,11 +70,6 @@ Public Class SAPGUI
         INI_FILECACHE_CHANGED = &H8000
     End Enum
 
-    Private Shared g As IntPtr
-    Private Shared h As IntPtr
-    Private Shared j As Integer
-    Private Shared k As Integer
-
     Declare Function IsThemeActive Lib "UxTheme.dll" () As Boolean
 
     <DllImport("kernel32.dll", EntryPoint:="IsWow64Process", SetLastError:=True)>
@@ -178,14 +173,14 @@ Public Class SAPGUI
         Dim MeProcess As Process
         MeProcess = Process.GetCurrentProcess()
         ' We declare our bool value
-        Dim Is64bit_ As Boolean = False
+        Dim isWow64 As Boolean = False
         Try
             ' Indicates if the process is running under Wow64 or not
             ' WOW (Windows on Windows) allows 32-bit Windows-based 
             ' applications to run on 64-bit Windows.
-            If IsWow64Process(MeProcess.Handle, Is64bit_) <> 0 Then
+            If IsWow64Process(MeProcess.Handle, isWow64) <> 0 Then
                 'Process is running under Wow64
-                Return Is64bit_
+                Return isWow64
             Else
                 Return True
             End If
@@ -215,9 +210,7 @@ Public Class SAPGUI
     Public Shared Function GetInstallDir() As String
         Dim reg As Microsoft.Win32.RegistryKey
         Dim tmp As Object
-        Dim corr As Integer
 
-        corr = 0
         ' The 32-bit registry view is tried first, then the native one; ".." is returned when
         ' neither key exists.
         reg = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\Wow6432Node\SAP\SAP Shared")
@@ -277,7 +270,7 @@ Public Class SAPGUI
         Return False
     End Function
 
-    Public Shared Function GetLocaldatdaDir() As String
+    Public Shared Function GetLocalDataDir() As String
         Dim sapreg As Microsoft.Win32.RegistryKey
         Dim Tmp As Object
         sapreg = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\SAP\SAPGUI Front\SAP Frontend Server\LocalData")
@@ -429,38 +422,38 @@ Public Class SAPGUI
         ' the const value not given will produce "Enjoy" as default
         Theme2String = "Enjoy"
         Select Case theme
-            Case 0
+            Case Themes.cClassic
                 Theme2String = "Classic"
-            Case 2
+            Case Themes.cEnjoy
                 Theme2String = "Enjoy"
 
-            Case 3
+            Case Themes.cStreamline
                 Theme2String = "Streamline"
-            Case 4
+            Case Themes.cTradeshow
                 Theme2String = "Tradeshow"
-            Case 5
+            Case Themes.cHighContrast
                 Theme2String = "High Contrast Theme"
-            Case 1
+            Case Themes.cWindowsTheme
                 Theme2String = "System Dependent"
-            Case 6
+            Case Themes.cSystemSpecific
                 Theme2String = "System Specific"
-            Case 7
+            Case Themes.cNova
                 Theme2String = "Nova"
         End Select
     End Function
 
     Public Shared Function String2Theme(ByVal theme As String) As Integer
         ' the const value not given will produce "Enjoy" as default
-        String2Theme = 2
+        String2Theme = Themes.cEnjoy
         Select Case theme
-            Case "Classic" : String2Theme = 0
-            Case "Enjoy" : String2Theme = 2
-            Case "Streamline" : String2Theme = 3
-            Case "Tradeshow" : String2Theme = 4
-            Case "High Contrast Theme" : String2Theme = 5
-            Case "System Dependent" : String2Theme = 1
-            Case "System Specific" : String2Theme = 6
-            Case "Nova" : String2Theme = 7
+            Case "Classic" : String2Theme = Themes.cClassic
+            Case "Enjoy" : String2Theme = Themes.cEnjoy
+            Case "Streamline" : String2Theme = Themes.cStreamline
+            Case "Tradeshow" : String2Theme = Themes.cTradeshow
+            Case "High Contrast Theme" : String2Theme = Themes.cHighContrast
+            Case "System Dependent" : String2Theme = Themes.cWindowsTheme
+            Case "System Specific" : String2Theme = Themes.cSystemSpecific
+            Case "Nova" : String2Theme = Themes.cNova
         End Select
     End Function
 
@@ -837,8 +830,6 @@ Public Class SAPGUI
         If IsInstalled() Then
             'read fonts from registry or theme file..
             Dim reg As Microsoft.Win32.RegistryKey
-            Dim default_int As Integer
-            default_int = 0
             Select Case themeName
                 ' varBold and fixBold are set only on this path; XML themes leave the caller's
                 ' values.
@@ -942,13 +933,11 @@ Public Class SAPGUI
     End Function
 
     Public Shared Sub BroadcastUpdates()
-        Dim strA As String = cSapGuiMsgIniFile
         Dim ival As Integer
         ' send update notification to all gui instances
 
         ' register profile change message and send change to all gui instances
-        j = clsWindowMessaging.RegisterWindowMessage(strA)
-        ival = 0
+        Dim nMsgIniFile As IntPtr = clsWindowMessaging.RegisterWindowMessage(cSapGuiMsgIniFile)
         ival = ival Or SapGuiMsgProfileLevel.INI_COLOR_CHANGED
         ival = ival Or SapGuiMsgProfileLevel.INI_FONT_CHANGED
         ival = ival Or SapGuiMsgProfileLevel.INI_CODE_CHANGED
@@ -964,18 +953,17 @@ Public Class SAPGUI
         ival = ival Or SapGuiMsgProfileLevel.INI_GUI_XT
         ival = ival Or SapGuiMsgProfileLevel.INI_HISTORY_CHANGED
         ival = ival Or SapGuiMsgProfileLevel.INI_FILECACHE_CHANGED
-        ' 65535 is HWND_BROADCAST, so every top-level window gets the message, and only windows
+        ' With HWND_BROADCAST (65535) every top-level window gets the message, and only windows
         ' that registered the same name recognise it. PostMessage returns without waiting for
         ' them. The mask holds every flag except INI_KANJIKEY_CHANGED: &HFFFF minus &H20 gives
         ' &HFFDF (65503).
-        g = clsWindowMessaging.PostMessage(65535, j, ival, 0)
+        clsWindowMessaging.PostMessage(clsWindowMessaging.HWND_BROADCAST, nMsgIniFile, ival, 0)
     End Sub
 
     Public Shared Sub BroadcastTermination()
-        Dim strM As String = cSapGuiMsgTerminate
         ' send termination message to all gui instances
-        k = clsWindowMessaging.RegisterWindowMessage(strM)
-        h = clsWindowMessaging.PostMessage(65535, k, 1, 0)
+        Dim nMsgTerminate As IntPtr = clsWindowMessaging.RegisterWindowMessage(cSapGuiMsgTerminate)
+        clsWindowMessaging.PostMessage(clsWindowMessaging.HWND_BROADCAST, nMsgTerminate, 1, 0)
     End Sub
 
 

@@ -39,7 +39,7 @@ Public Class StandInJobsTests
         Registry.LocalMachine.DeleteSubKeyTree("SOFTWARE\SAP\SAP Shared")
         Try
             Assert.False(SAPGUI.IsInstalled())
-            Assert.Equal("", SAPGUI.GetLocaldatdaDir())
+            Assert.Equal("", SAPGUI.GetLocalDataDir())
             Dim f As Form1 = ShowMainForm()
             Try
                 Dim info As String = FindControl(SelectNode(f, "System Information"), "LabelInfo").Text
