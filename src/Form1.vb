@@ -155,46 +155,46 @@ Partial Public Class Form1
         End With
 
         'choose a theme
-        pi = New CPaneInfo(2, "PaneThemesOverview", 1)
+        pi = New CPaneInfo(Views.cThemesOverview, "PaneThemesOverview", Icons.Tree.cWindow)
         ' The Tag links the node back to its CPaneInfo; tree_AfterSelect depends on it.
         pi.treenode = New TreeNode(pi.langText, pi.icon, pi.iconSelected)
         pi.treenode.Tag = pi
         m_paneList.Add(pi)
         tree.Nodes.Add(pi.treenode)
-        pni = New CPaneInfo(3, "PaneThemes1", 10)
+        pni = New CPaneInfo(Views.cThemesThemes, "PaneThemes1", Icons.Tree.cThemePanel)
         pni.treenode = New TreeNode(pni.langText, pni.icon, pni.iconSelected)
         pni.treenode.Tag = pni
         m_paneList.Add(pni)
         pi.treenode.Nodes.Add(pni.treenode)
-        pni = New CPaneInfo(10, "PaneAcc1", 4)
+        pni = New CPaneInfo(Views.cAccPane1, "PaneAcc1", Icons.Tree.cFontPanel)
         pni.treenode = New TreeNode(pni.langText, pni.icon, pni.iconSelected)
         pni.treenode.Tag = pni
         m_paneList.Add(pni)
         pi.treenode.Nodes.Add(pni.treenode)
         'choose the text appearance
-        pi = New CPaneInfo(9, "PaneAccOverview", 7)
+        pi = New CPaneInfo(Views.cAccOverview, "PaneAccOverview", Icons.Tree.cMousePanel)
         pi.treenode = New TreeNode(pi.langText, pi.icon, pi.iconSelected)
         pi.treenode.Tag = pi
         m_paneList.Add(pi)
         tree.Nodes.Add(pi.treenode)
-        pni = New CPaneInfo(11, "PaneAcc2", 6)
+        pni = New CPaneInfo(Views.cAccPane2, "PaneAcc2", Icons.Tree.cKeyboardPanel)
         pni.treenode = New TreeNode(pni.langText, pni.icon, pni.iconSelected)
         pni.treenode.Tag = pni
         m_paneList.Add(pni)
         pi.treenode.Nodes.Add(pni.treenode)
-        pni = New CPaneInfo(12, "PaneAcc3", 7)
+        pni = New CPaneInfo(Views.cAccPane3, "PaneAcc3", Icons.Tree.cMousePanel)
         pni.treenode = New TreeNode(pni.langText, pni.icon, pni.iconSelected)
         pni.treenode.Tag = pni
         m_paneList.Add(pni)
         pi.treenode.Nodes.Add(pni.treenode)
         'sound
-        pni = New CPaneInfo(8, "PaneSound1", 9)
+        pni = New CPaneInfo(Views.cSounds, "PaneSound1", Icons.Tree.cSoundPanel)
         pni.treenode = New TreeNode(pni.langText, pni.icon, pni.iconSelected)
         pni.treenode.Tag = pni
         m_paneList.Add(pni)
         pi.treenode.Nodes.Add(pni.treenode)
         'message
-        pii = New CPaneInfo(1, "PaneMessage", 5)
+        pii = New CPaneInfo(Views.cMessage, "PaneMessage", Icons.Tree.cInfoPanel)
         pii.treenode = New TreeNode(pii.langText, pii.icon, pii.iconSelected)
         pii.treenode.Tag = pii
         m_paneList.Add(pii)
@@ -232,68 +232,68 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Each call builds a fresh pane from the current m_allSettings, so re-selecting the same view
-    ''' refreshes it. View 1 reuses the single message pane, and 0 just empties the panel.
+    ''' refreshes it. cMessage reuses the single message pane, and cNothing empties the panel.
     ''' </summary>
     Private Sub SetSelectedView(ByVal view As Integer)
 
         Select Case view
-            Case 0
+            Case Views.cNothing
                 m_currentForm = Nothing
                 panelMain.Controls.Clear()
-            Case 1
+            Case Views.cMessage
                 m_currentForm = Nothing
                 ' The message pane is created once in Form1_Load, so the state set there survives
                 ' switching views.
                 m_currentForm = m_messagePane
                 panelMain.Controls.Clear()
                 panelMain.Controls.Add(m_currentForm)
-            Case 2
+            Case Views.cThemesOverview
                 m_currentForm = Nothing
                 m_currentForm = New PaneThemesOverview()
                 panelMain.Controls.Clear()
                 panelMain.Controls.Add(m_currentForm)
-            Case 3
+            Case Views.cThemesThemes
                 m_currentForm = Nothing
                 m_currentForm = New PaneThemes1(m_allSettings.Themes)
                 panelMain.Controls.Clear()
                 panelMain.Controls.Add(m_currentForm)
-            Case 4
+            Case Views.cThemesColorVariations
                 m_currentForm = Nothing
                 m_currentForm = New PaneColorVariations()
                 panelMain.Controls.Clear()
                 panelMain.Controls.Add(m_currentForm)
-            Case 5
+            Case Views.cThemesSystems
                 m_currentForm = Nothing
                 m_currentForm = New PaneThemesSystems
                 panelMain.Controls.Clear()
                 panelMain.Controls.Add(m_currentForm)
-            Case 6
-            Case 9
+            Case Views.cThemesColors
+            Case Views.cAccOverview
                 m_currentForm = Nothing
                 m_currentForm = New PaneAccOverview()
                 panelMain.Controls.Clear()
                 panelMain.Controls.Add(m_currentForm)
-            Case 10
+            Case Views.cAccPane1
                 m_currentForm = Nothing
                 m_currentForm = New PaneAcc1()
                 panelMain.Controls.Clear()
                 panelMain.Controls.Add(m_currentForm)
-            Case 11
+            Case Views.cAccPane2
                 m_currentForm = Nothing
                 m_currentForm = New PaneAcc2(m_allSettings)
                 panelMain.Controls.Clear()
                 panelMain.Controls.Add(m_currentForm)
-            Case 12
+            Case Views.cAccPane3
                 m_currentForm = Nothing
                 m_currentForm = New PaneAcc3(m_allSettings)
                 panelMain.Controls.Clear()
                 panelMain.Controls.Add(m_currentForm)
-            Case 7
+            Case Views.cSoundsOverview
                 m_currentForm = Nothing
                 m_currentForm = New PaneSoundOverview
                 panelMain.Controls.Clear()
                 panelMain.Controls.Add(m_currentForm)
-            Case 8
+            Case Views.cSounds
                 m_currentForm = Nothing
                 m_currentForm = New PaneSound1(m_allSettings.Sounds)
                 panelMain.Controls.Clear()
@@ -318,7 +318,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' End stops the process at once; FormClosing and Dispose do not run.
     ''' </summary>
-    Private Sub MenuItem10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemExitApp.Click
+    Private Sub MenuItemExitApp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemExitApp.Click
         End
     End Sub
 
@@ -472,24 +472,24 @@ Partial Public Class Form1
 #End Region
 
     Private Sub MenuViewThemes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuViewThemes.Click
-        ' The numbers in these menu handlers must match the Case values in SetSelectedView.
-        SetSelectedView(3)
+        ' The views in these menu handlers must match the Case values in SetSelectedView.
+        SetSelectedView(Views.cThemesThemes)
     End Sub
 
     Private Sub MenuViewFonts_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuViewFonts.Click
-        SetSelectedView(10)
+        SetSelectedView(Views.cAccPane1)
     End Sub
 
     Private Sub MenuViewKeyboard_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuViewKeyboard.Click
-        SetSelectedView(11)
+        SetSelectedView(Views.cAccPane2)
     End Sub
 
     Private Sub MenuViewSounds_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuViewSounds.Click
-        SetSelectedView(8)
+        SetSelectedView(Views.cSounds)
     End Sub
 
     Private Sub MenuViewVisuals_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuViewVisuals.Click
-        SetSelectedView(12)
+        SetSelectedView(Views.cAccPane3)
     End Sub
 
     Private Sub ButtonOK_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonOK.Enter
