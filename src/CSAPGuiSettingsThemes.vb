@@ -39,7 +39,7 @@ Public Class CSAPGuiSettingsThemes
         SAPGUI.SetCurrentTheme(work.currentThemeName)
         ' The accessibility mode is written only when the domain equals SAP_ALL, compared ignoring
         ' case. In any other domain only the theme changes.
-        If String.Compare(SAPGUI.GetDomain(), "SAP_ALL", True) = 0 Then
+        If String.Compare(SAPGUI.GetDomain(), SAPGUI.cSAPInternalDomain, True) = 0 Then
             SAPGUI.SetCurrentAccMode(work.currentAccMode)
         End If
     End Sub

@@ -71,24 +71,23 @@ Public Class PaneThemes1
 
         ' The accessibility checkbox only exists for the SAP_ALL domain. Elsewhere it is hidden,
         ' and every accessibility step in this pane is skipped through its Visible check.
-        If String.Compare(SAPGUI.GetDomain(), "SAP_ALL", True) = 0 Then
+        If String.Compare(SAPGUI.GetDomain(), SAPGUI.cSAPInternalDomain, True) = 0 Then
             ckUseAccMode.Text = mytexts.GetLanguageText("ckUseAccMode")
         Else
             ckUseAccMode.Visible = False
         End If
 
-        Dim lv As ListView = lvMenu
         ' The first argument is the item key, which DoItemSelectionChanged matches by name. The
         ' last argument is the image index.
-        lv.Items.Add("classic", mytexts.GetLanguageText("ClassicTheme"), 0)
-        lv.Items.Add("xp", mytexts.GetLanguageText("XPTheme"), 1)
-        lv.Items.Add("enjoy", mytexts.GetLanguageText("EnjoyTheme"), 2)
-        lv.Items.Add("stream", mytexts.GetLanguageText("StreamlineTheme"), 3)
-        lv.Items.Add("trade", mytexts.GetLanguageText("TradeshowTheme"), 4)
-        lv.Items.Add("high", mytexts.GetLanguageText("HighContrastTheme"), 5)
-        lv.Items.Add("spec", mytexts.GetLanguageText("SpecificTheme"), 6)
+        lvMenu.Items.Add("classic", mytexts.GetLanguageText("ClassicTheme"), 0)
+        lvMenu.Items.Add("xp", mytexts.GetLanguageText("XPTheme"), 1)
+        lvMenu.Items.Add("enjoy", mytexts.GetLanguageText("EnjoyTheme"), 2)
+        lvMenu.Items.Add("stream", mytexts.GetLanguageText("StreamlineTheme"), 3)
+        lvMenu.Items.Add("trade", mytexts.GetLanguageText("TradeshowTheme"), 4)
+        lvMenu.Items.Add("high", mytexts.GetLanguageText("HighContrastTheme"), 5)
+        lvMenu.Items.Add("spec", mytexts.GetLanguageText("SpecificTheme"), 6)
         ' Nova takes position and theme number 7.
-        If True Or (String.Compare(SAPGUI.GetDomain(), "SAP_ALL", True) = 0) Then lv.Items.Add("nova", mytexts.GetLanguageText("NovaTheme"), 7)
+        If True Or (String.Compare(SAPGUI.GetDomain(), SAPGUI.cSAPInternalDomain, True) = 0) Then lvMenu.Items.Add("nova", mytexts.GetLanguageText("NovaTheme"), 7)
 
         UpdateForm()
         MyBase.OnLoad(e)
@@ -97,7 +96,7 @@ Public Class PaneThemes1
     Private Sub UpdateForm()
         'init themes and select current theme...
         Dim Theme As String = SAPGUI.GetCurrentTheme()
-        Dim themenT As Integer = SAPGUI.String2Theme(Theme)
+        Dim themeNumber As Integer = SAPGUI.String2Theme(Theme)
 
         'init acc mode and select current mode if shown...
         Dim AccMode As String
@@ -116,20 +115,20 @@ Public Class PaneThemes1
         End If
 
         'set selected theme if inside number of available themes
-        If themenT < lvMenu.Items.Count Then
+        If themeNumber < lvMenu.Items.Count Then
             'execute selection...
-            SetSelectedTheme(themenT)
+            SetSelectedTheme(themeNumber)
             ' List position, image index and theme number must all match, so items are added in
             ' theme order 0 to 7. Images 8 to 15 in ImageList2 are the "default" variants of
             ' images 0 to 7, so the +8 below marks the current theme. For example, nova goes from
             ' image 7 to image 15. Selecting the item also raises ItemSelectionChanged, which runs
             ' DoItemSelectionChanged.
-            lvMenu.Items(themenT).Selected = True
+            lvMenu.Items(themeNumber).Selected = True
             '...and set default sign
-            lvMenu.Items(themenT).ImageIndex = lvMenu.Items(themenT).ImageIndex + 8
+            lvMenu.Items(themeNumber).ImageIndex = lvMenu.Items(themeNumber).ImageIndex + 8
             ' UpdateForm runs only from OnLoad, so the suffix is appended once.
-            lvMenu.Items(themenT).Text = lvMenu.Items(themenT).Text + " " + mytexts.GetLanguageText("DefaultSuffix")
-            lvMenu.Items(themenT).EnsureVisible()
+            lvMenu.Items(themeNumber).Text = lvMenu.Items(themeNumber).Text + " " + mytexts.GetLanguageText("DefaultSuffix")
+            lvMenu.Items(themeNumber).EnsureVisible()
         End If
     End Sub
 
@@ -188,36 +187,36 @@ Public Class PaneThemes1
                 ' checkbox, which was re-enabled above for every other theme.
                 Case "classic"
                     Form1.SetPreviewPicture(mytexts.GetLanguageText("ClassicTheme"), "themeClassic.png", mytexts.GetLanguageText("ClassicThemeDesc"))
-                    newTheme = 0
+                    newTheme = Themes.cClassic
                     If ckUseAccMode.Visible Then
                         ckUseAccMode.Enabled = False
                         ckUseAccMode.Checked = True
                     End If
                 Case "xp"
                     Form1.SetPreviewPicture(mytexts.GetLanguageText("XPTheme"), "themeXP.png", mytexts.GetLanguageText("XPThemeDesc"))
-                    newTheme = 1
+                    newTheme = Themes.cWindowsTheme
                     If ckUseAccMode.Visible Then
                         ckUseAccMode.Enabled = False
                         ckUseAccMode.Checked = False
                     End If
                 Case "enjoy"
                     Form1.SetPreviewPicture(mytexts.GetLanguageText("EnjoyTheme"), "themeEnjoy.png", mytexts.GetLanguageText("EnjoyThemeDesc"))
-                    newTheme = 2
+                    newTheme = Themes.cEnjoy
                 Case "stream"
                     Form1.SetPreviewPicture(mytexts.GetLanguageText("StreamlineTheme"), "themeStreamline.png", mytexts.GetLanguageText("StreamlineThemeDesc"))
-                    newTheme = 3
+                    newTheme = Themes.cStreamline
                 Case "trade"
                     Form1.SetPreviewPicture(mytexts.GetLanguageText("TradeshowTheme"), "themeTradeshow.png", mytexts.GetLanguageText("TradeshowThemeDesc"))
-                    newTheme = 4
+                    newTheme = Themes.cTradeshow
                 Case "high"
                     Form1.SetPreviewPicture(mytexts.GetLanguageText("HighContrastTheme"), "themeHighcontrast.png", mytexts.GetLanguageText("HighContrastThemeDesc"))
-                    newTheme = 5
+                    newTheme = Themes.cHighContrast
                 Case "spec"
                     Form1.SetPreviewPicture(mytexts.GetLanguageText("SpecificTheme"), "themeSpecific.png", mytexts.GetLanguageText("SpecificThemeDesc"))
-                    newTheme = 6
+                    newTheme = Themes.cSystemSpecific
                 Case "nova"
                     Form1.SetPreviewPicture(mytexts.GetLanguageText("NovaTheme"), "themeNova.png", mytexts.GetLanguageText("NovaThemeDesc"))
-                    newTheme = 7
+                    newTheme = Themes.cNova
             End Select
             ' If no case matches, newTheme keeps its default of 0, which is classic.
             SetSelectedTheme(newTheme)
