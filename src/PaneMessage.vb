@@ -43,11 +43,11 @@ Public Class PaneMessage
         Dim strAppPath As String = ""
         Dim strAppdir As String = ""
         strAppdir = System.Environment.GetFolderPath(System.Environment.SpecialFolder.ProgramFiles)
-        strAppPath = strAppdir & "\SAP\SapSetup\setup\NwCheckWorkstation.exe"
+        strAppPath = strAppdir & SAPGUI.cInstallCheckTool
         ' On 64-bit Windows the tool is looked for under the x86 folder, so "C:\Program Files"
         ' becomes "C:\Program Files (x86)".
         If SAPGUI.Is64Bit() = True Then
-            strAppPath = strAppdir & " (x86)" & "\SAP\SapSetup\setup\NwCheckWorkstation.exe"
+            strAppPath = strAppdir & SAPGUI.cProgramFiles64BitPostfix & SAPGUI.cInstallCheckTool
         End If
 
         ' The path is stored only when the file exists, and GetInstallCheckPath reads that stored
@@ -172,7 +172,7 @@ Public Class PaneMessage
 
     End Sub
 
-    Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkCheckWorkstation.LinkClicked
+    Private Sub LinkCheckWorkstation_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkCheckWorkstation.LinkClicked
         ' The tool is checked again in case it was removed after the pane loaded.
         If InstallCheckToolExists() = True Then
 
