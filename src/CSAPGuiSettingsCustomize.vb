@@ -52,7 +52,7 @@ Public Class CSAPGuiSettingsCustomize
         Public bBeepError As Boolean
 
         Public Const tBubbleDelayKey As String = "BubbleDelay"
-        Public Const bBubbleDelayFactoryDefault As Integer = 2
+        Public Const nBubbleDelayFactoryDefault As Integer = 2
         Public nBubbleDelay As Integer
 
         Public Const tBubbleOnTabKey As String = "BubbleOnTab"
@@ -170,14 +170,13 @@ Public Class CSAPGuiSettingsCustomize
     ''' is the snapshot that RevertValues returns to.
     ''' </summary>
     Public r As Cu
-    Dim work As Cu
     Dim backup As Cu
 
     Public Sub ApplyValues() Implements ISettings.ApplyValues
         Dim objKey As RegistryKey = Nothing
         ' CreateSubKey opens the key writable and creates it when absent, so on a first run the
         ' values land in a new empty key instead of failing.
-        objKey = Registry.CurrentUser.CreateSubKey("Software\SAP\SAPGui Front\SAP Frontend Server\Accessibility")
+        objKey = Registry.CurrentUser.CreateSubKey(SAPGUI.cRegPathAccessibility)
         If Not IsNothing(objKey) Then
             ' A Boolean passed with RegistryValueKind.DWord is stored as 1 for True and 0 for
             ' False.
@@ -185,7 +184,7 @@ Public Class CSAPGuiSettingsCustomize
             objKey.SetValue("EnhancedTabChain", r.bEnhancedTabChain, RegistryValueKind.DWord)
             objKey.Close()
         End If
-        objKey = Registry.CurrentUser.CreateSubKey("Software\SAP\SAPGui Front\SAP Frontend Server\Customize")
+        objKey = Registry.CurrentUser.CreateSubKey(SAPGUI.cRegPathCustomize)
         If Not IsNothing(objKey) Then
             objKey.SetValue("AutoTAB", r.bAutoTab, RegistryValueKind.DWord)
             objKey.SetValue("PositionTAB", r.bPositionTab, RegistryValueKind.DWord)
@@ -224,7 +223,7 @@ Public Class CSAPGuiSettingsCustomize
         Dim objKey As RegistryKey = Nothing
         ' Reading also goes through CreateSubKey, so it creates missing keys as a side effect and
         ' needs write access under the current user hive.
-        objKey = Registry.CurrentUser.CreateSubKey("Software\SAP\SAPGui Front\SAP Frontend Server\Accessibility")
+        objKey = Registry.CurrentUser.CreateSubKey(SAPGUI.cRegPathAccessibility)
         If Not IsNothing(objKey) Then
             ' A missing value falls back to its factory default. CBool turns any nonzero DWord
             ' into True, so a stored 2 reads as True. A stored value that CBool cannot convert
@@ -233,7 +232,7 @@ Public Class CSAPGuiSettingsCustomize
             r.bEnhancedTabChain = CBool(objKey.GetValue("EnhancedTabChain", Cu.bEnhancedTabChainFactoryDefault))
             objKey.Close()
         End If
-        objKey = Registry.CurrentUser.CreateSubKey("Software\SAP\SAPGui Front\SAP Frontend Server\Customize")
+        objKey = Registry.CurrentUser.CreateSubKey(SAPGUI.cRegPathCustomize)
         If Not IsNothing(objKey) Then
             r.bAutoTab = CBool(objKey.GetValue("AutoTAB", Cu.bAutoTabFactoryDefault))
             r.bPositionTab = CBool(objKey.GetValue("PositionTAB", Cu.bPositionTabFactoryDefault))
@@ -269,11 +268,10 @@ Public Class CSAPGuiSettingsCustomize
             r.sCustomFontPropFacename = CStr(objKey.GetValue("CustomProp.Facename", Cu.sCustomFontPropFacenameDefault))
             r.bBubbleOnTab = CBool(objKey.GetValue("BubbleOnTab", Cu.bBubbleOnTabFactoryDefault))
             ' BubbleDelay defaults to 2 when the value is missing.
-            r.nBubbleDelay = CInt(objKey.GetValue("BubbleDelay", Cu.bBubbleDelayFactoryDefault))
+            r.nBubbleDelay = CInt(objKey.GetValue("BubbleDelay", Cu.nBubbleDelayFactoryDefault))
             objKey.Close()
-            ' Snapshots are taken only when the Customize key opens. If it does not, backup keeps
+            ' The snapshot is taken only when the Customize key opens. If it does not, backup keeps
             ' the earlier state while the Accessibility values in r have already been replaced.
-            work = r
             backup = r
         End If
     End Sub
@@ -317,7 +315,7 @@ Public Class CSAPGuiSettingsCustomize
         r.sCustomFontFacename = Cu.sCustomFontFacenameDefault
         r.sCustomFontPropFacename = Cu.sCustomFontPropFacenameDefault
         r.bBubbleOnTab = Cu.bBubbleOnTabFactoryDefault
-        r.nBubbleDelay = Cu.bBubbleDelayFactoryDefault
+        r.nBubbleDelay = Cu.nBubbleDelayFactoryDefault
         ApplyValues()
         ApplyFontFacenames()
     End Sub
@@ -335,7 +333,7 @@ Public Class CSAPGuiSettingsCustomize
     ''' back.
     ''' </summary>
     Private Sub ApplyFontFacenames()
-        Dim objKey As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\SAP\SAPGui Front\SAP Frontend Server\Customize")
+        Dim objKey As RegistryKey = Registry.CurrentUser.CreateSubKey(SAPGUI.cRegPathCustomize)
         objKey.SetValue("Font.Facename", r.sFontFacename)
         objKey.SetValue("Prop.Facename", r.sFontPropFacename)
         objKey.SetValue("CustomFont.Facename", r.sCustomFontFacename)

@@ -34,7 +34,7 @@ Public Class CSAPGuiSettingsFonts
         If SAPGUI.IsInstalled() Then
             ' CreateSubKey opens the Appearance key, or creates it when absent. This runs only
             ' when SAPGUI.IsInstalled returns true.
-            l_key = Registry.CurrentUser.CreateSubKey("Software\SAP\General\Appearance")
+            l_key = Registry.CurrentUser.CreateSubKey(SAPGUI.cRegPathAppearance)
             If Not IsNothing(l_key) Then
                 l_key.Close()
             End If

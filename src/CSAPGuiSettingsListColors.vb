@@ -94,19 +94,19 @@ Public Class CSAPGuiSettingsListColors
         Dim result As Color
         Dim l_temp As String
         Dim l_tempDefault As String
-        Dim M_sapColorsKey As RegistryKey
+        Dim l_sapColorsKey As RegistryKey
         l_temp = ""
         l_tempDefault = GetDefaultColor(colorName)
 
         ' This default stands when the Palette key does not exist for the current user.
         result = SAPGUI.GetColorByString(l_tempDefault)
 
-        M_sapColorsKey = Registry.CurrentUser.OpenSubKey("Software\SAP\SAPGUI Front\SAP Frontend Server\Palette", True)
-        If Not IsNothing(M_sapColorsKey) Then
+        l_sapColorsKey = Registry.CurrentUser.OpenSubKey(SAPGUI.cRegPathGuiColors, True)
+        If Not IsNothing(l_sapColorsKey) Then
             ' A key that exists but lacks this single value also yields the factory default.
-            l_temp = CType(M_sapColorsKey.GetValue(colorName, l_tempDefault), String)
+            l_temp = CType(l_sapColorsKey.GetValue(colorName, l_tempDefault), String)
             result = SAPGUI.GetColorByString(l_temp)
-            M_sapColorsKey.Close()
+            l_sapColorsKey.Close()
         End If
         Return result
     End Function
@@ -199,41 +199,41 @@ Public Class CSAPGuiSettingsListColors
         Dim l_stringvalue As String
         Dim l_value As Color
         Dim l_counter As Integer
-        Dim M_sapColorsKey As RegistryKey
-        M_sapColorsKey = Registry.CurrentUser.OpenSubKey("Software\SAP\SAPGUI Front\SAP Frontend Server\Palette", True)
-        If IsNothing(M_sapColorsKey) Then
+        Dim l_sapColorsKey As RegistryKey
+        l_sapColorsKey = Registry.CurrentUser.OpenSubKey(SAPGUI.cRegPathGuiColors, True)
+        If IsNothing(l_sapColorsKey) Then
             Return
         End If
         For l_counter = 1 To 9
             l_value = GetNamedColor("NormalColor" & l_counter)
             ' Converts the Color back into the string form that GetRegistryBasedListColor reads.
             l_stringvalue = SAPGUI.GetStringByColor(l_value)
-            M_sapColorsKey.SetValue("NormalColor" & l_counter, l_stringvalue)
+            l_sapColorsKey.SetValue("NormalColor" & l_counter, l_stringvalue)
 
             l_value = GetNamedColor("NormalText" & l_counter)
             l_stringvalue = SAPGUI.GetStringByColor(l_value)
-            M_sapColorsKey.SetValue("NormalText" & l_counter, l_stringvalue)
+            l_sapColorsKey.SetValue("NormalText" & l_counter, l_stringvalue)
         Next
         For l_counter = 1 To 9
             l_value = GetNamedColor("IntensiveColor" & l_counter)
             l_stringvalue = SAPGUI.GetStringByColor(l_value)
-            M_sapColorsKey.SetValue("IntensiveColor" & l_counter, l_stringvalue)
+            l_sapColorsKey.SetValue("IntensiveColor" & l_counter, l_stringvalue)
 
             l_value = GetNamedColor("IntensiveText" & l_counter)
             l_stringvalue = SAPGUI.GetStringByColor(l_value)
-            M_sapColorsKey.SetValue("IntensiveText" & l_counter, l_stringvalue)
+            l_sapColorsKey.SetValue("IntensiveText" & l_counter, l_stringvalue)
         Next
         For l_counter = 1 To 9
             l_value = GetNamedColor("InverseColor" & l_counter)
             l_stringvalue = SAPGUI.GetStringByColor(l_value)
-            M_sapColorsKey.SetValue("InverseColor" & l_counter, l_stringvalue)
+            l_sapColorsKey.SetValue("InverseColor" & l_counter, l_stringvalue)
 
             l_value = GetNamedColor("InverseText" & l_counter)
             l_stringvalue = SAPGUI.GetStringByColor(l_value)
-            M_sapColorsKey.SetValue("InverseText" & l_counter, l_stringvalue)
+            l_sapColorsKey.SetValue("InverseText" & l_counter, l_stringvalue)
         Next
         ' Closed only on this path; the early return above never opened a key.
-        M_sapColorsKey.Close()
+        l_sapColorsKey.Close()
 
     End Sub
 End Class

@@ -45,7 +45,7 @@ Public Class CSAPGuiSettingsSounds
         End If
 
         'Starte SAP Regeditierung
-        objKey = Registry.CurrentUser.CreateSubKey("Software\SAP\General\Appearance")
+        objKey = Registry.CurrentUser.CreateSubKey(SAPGUI.cRegPathAppearance)
         If workingSet.Sound = True Then
             objKey.SetValue(cSound, "On")
         Else
@@ -58,7 +58,7 @@ Public Class CSAPGuiSettingsSounds
         End If
         objKey.Close()
 
-        objKey = Registry.CurrentUser.CreateSubKey("Software\SAP\SAPGui Front\SAP Frontend Server\Customize")
+        objKey = Registry.CurrentUser.CreateSubKey(SAPGUI.cRegPathCustomize)
         objKey.SetValue(cBeepError, workingSet.beepOnError, RegistryValueKind.DWord)
         objKey.SetValue(cBeepAbort, workingSet.beepOnAbort, RegistryValueKind.DWord)
         objKey.Close()
@@ -76,7 +76,7 @@ Public Class CSAPGuiSettingsSounds
         End If
 
         'Starte SAP Registeraktion
-        objKey = Registry.CurrentUser.CreateSubKey("Software\SAP\General\Appearance")
+        objKey = Registry.CurrentUser.CreateSubKey(SAPGUI.cRegPathAppearance)
         If Not IsNothing(objKey) Then
 
             ' Welchen Wert unterstuetzen wir hier?
@@ -112,7 +112,7 @@ Public Class CSAPGuiSettingsSounds
             objKey.Close()
         End If
 
-        objKey = Registry.CurrentUser.CreateSubKey("Software\SAP\SAPGui Front\SAP Frontend Server\Customize")
+        objKey = Registry.CurrentUser.CreateSubKey(SAPGUI.cRegPathCustomize)
         If Not IsNothing(objKey) Then
 
             workingSet.beepOnError = CBool(objKey.GetValue(cBeepError, factoryDefaultSet.beepOnError))
