@@ -37,24 +37,23 @@ Public Class CommandlineHelper
     Private Sub Parse()
 
         Dim i As Integer
-        Dim c As String = " "
         Dim line As String = System.Environment.CommandLine
 
         Dim paramStr As String = ""
-        Dim instr As Boolean = False
+        Dim inQuotes As Boolean = False
         For i = 0 To Len(line) - 1
             ' Quote characters toggle the in-quotes state but are still copied into the argument.
             If line(i) = """"c Then
-                If instr Then instr = False Else instr = True
+                If inQuotes Then inQuotes = False Else inQuotes = True
             End If
 
             If line(i) = " "c Then
-                If Not instr Then
+                If Not inQuotes Then
                     ' Every unquoted space ends an argument, so two spaces in a row add an empty
                     ' entry.
                     args.Add(paramStr)
                     If verbose Then
-                        Console.Write(" " & paramStr & vbCr & vbLf)
+                        Console.Write(" " & paramStr & vbCrLf)
                     End If
                     paramStr = ""
                 Else
@@ -67,11 +66,11 @@ Public Class CommandlineHelper
         If Len(paramStr) > 0 Then
             args.Add(paramStr)
             If verbose Then
-                Console.Write(" " + paramStr + Chr(13) + Chr(10))
+                Console.Write(" " + paramStr + vbCrLf)
             End If
         End If
 
-        workDirectory = System.IO.Directory.GetCurrentDirectory.ToString()
+        workDirectory = System.IO.Directory.GetCurrentDirectory()
         ' Collection indexes start at 1, so this is the first token, the executable.
         executableFilename = CStr(args(1))
         If (executableFilename.LastIndexOf("\") > 0) Then
@@ -84,9 +83,9 @@ Public Class CommandlineHelper
         End If
 
         If verbose Then
-            Console.Write(">executable : " + executableFilename + Chr(13) + Chr(10))
-            Console.Write(">startup dir: " + startupDirectory + Chr(13) + Chr(10))
-            Console.Write(">work    dir: " + workDirectory + Chr(13) + Chr(10))
+            Console.Write(">executable : " + executableFilename + vbCrLf)
+            Console.Write(">startup dir: " + startupDirectory + vbCrLf)
+            Console.Write(">work    dir: " + workDirectory + vbCrLf)
         End If
     End Sub
 
@@ -97,22 +96,20 @@ Public Class CommandlineHelper
 
     Public Function GetParameter(param As String) As String
         Dim value As String = ""
-        Dim tst As String
-        Dim t, ups As Integer
+        Dim arg As String
+        Dim i As Integer
 
-        tst = ""
-        t = args.Count
-        For ups = 1 To t
-            tst = CStr(args(ups))
+        For i = 1 To args.Count
+            arg = CStr(args(i))
             ' Prefix test, so "/v" also matches "/verbose".
-            If (LCase(tst).StartsWith("/" + LCase(param))) Then
+            If (LCase(arg).StartsWith("/" + LCase(param))) Then
                 ' Later matches overwrite earlier ones, so the last matching argument wins.
                 ' Without "=", InStr gives 0 and the whole argument is returned.
-                value = Mid(tst, InStr(tst, "=") + 1)
-            ElseIf LCase(tst).StartsWith("-" + LCase(param)) Then
-                value = Mid(tst, InStr(tst, "=") + 1)
+                value = Mid(arg, InStr(arg, "=") + 1)
+            ElseIf LCase(arg).StartsWith("-" + LCase(param)) Then
+                value = Mid(arg, InStr(arg, "=") + 1)
             End If
-        Next ups
+        Next i
 
         Return value
     End Function
@@ -132,17 +129,17 @@ Public Class CommandlineHelper
 
     Public Function HasParameter(param As String) As Boolean
         Dim value As Boolean = False
-        Dim tst As String
-        Dim ups As Integer
+        Dim arg As String
+        Dim i As Integer
 
-        For ups = 1 To args.Count
-            tst = CStr(args(ups))
-            If LCase(tst).StartsWith("/" + LCase(param)) Then
+        For i = 1 To args.Count
+            arg = CStr(args(i))
+            If LCase(arg).StartsWith("/" + LCase(param)) Then
                 value = True
-            ElseIf LCase(tst).StartsWith("-" + LCase(param)) Then
+            ElseIf LCase(arg).StartsWith("-" + LCase(param)) Then
                 value = True
             End If
-        Next ups
+        Next i
 
         Return value
     End Function
