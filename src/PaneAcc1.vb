@@ -90,22 +90,22 @@ Public Class PaneAcc1
     End Sub
 
     Public Function GetFontSizeRounded(ByVal varSize As Single) As String
-        Dim varRoundedSize As Double
+        Dim roundingDifference As Double
         ' CInt rounds to the nearest whole number, halves to even, so this difference lies between
         ' -0.5 and 0.5; 10.75 gives 11 and -0.25, 10.25 gives 10 and 0.25.
-        varRoundedSize = varSize - CInt(varSize)
-        If varRoundedSize = 0 Then
+        roundingDifference = varSize - CInt(varSize)
+        If roundingDifference = 0 Then
             'No rounding difference so return varSize
             GetFontSizeRounded = varSize.ToString
         Else
             'There is a difference: is it filled?
-            If varRoundedSize >= 0.5 Then
+            If roundingDifference >= 0.5 Then
                 'Absolutely, or a half that CInt rounded down to even (10.5 gives 10), so round up
                 GetFontSizeRounded = (CInt(varSize) + 1).ToString
             Else
                 ' Negative differences also land here, so 10.75 returns CInt(10.75), which is
                 ' "11".
-                If varRoundedSize < 0.5 Then
+                If roundingDifference < 0.5 Then
                     'No, so round down
                     GetFontSizeRounded = CInt(varSize).ToString
                 Else
@@ -119,11 +119,11 @@ Public Class PaneAcc1
     Public Sub GetSettings()
         Dim fStyle As FontStyle
         Dim isBoldFontFF As Boolean
-        Dim tim As String 'text input mono
-        Dim fontSize As Integer
+        Dim fontNameFF As String
+        Dim fontSizeFF As Integer
         Dim isBoldFontPF As Boolean
-        Dim tpn As String = "" 'text proportional name
-        tim = ""
+        Dim fontNamePF As String = ""
+        fontNameFF = ""
         isBoldFontPF = False
         isBoldFontFF = False
         fStyle = FontStyle.Regular
@@ -134,18 +134,18 @@ Public Class PaneAcc1
 
         ' The locals start as empty names, size 0 and not bold. The fonts are built from whatever
         ' they hold after this call.
-        SAPGUI.GetThemeFonts(curTheme, tim, fontSize, isBoldFontFF, tpn, fontSizePF, isBoldFontPF)
+        SAPGUI.GetThemeFonts(curTheme, fontNameFF, fontSizeFF, isBoldFontFF, fontNamePF, fontSizePF, isBoldFontPF)
 
         If isBoldFontPF Then
             fStyle = FontStyle.Bold
         End If
-        varFont = New Font(tpn, fontSizePF, fStyle, GraphicsUnit.Point, 0)
+        varFont = New Font(fontNamePF, fontSizePF, fStyle, GraphicsUnit.Point, 0)
         ' Reset the style so that a bold proportional font does not make the fixed font bold.
         fStyle = FontStyle.Regular
         If isBoldFontFF Then
             fStyle = FontStyle.Bold
         End If
-        fixFont = New Font(tim, fontSize, fStyle, GraphicsUnit.Point, 0)
+        fixFont = New Font(fontNameFF, fontSizeFF, fStyle, GraphicsUnit.Point, 0)
         'Test to see if we are using a theme that allows us to change fonts
         If curTheme = "Classic" Or curTheme = "System Dependent" Then
             'We see such a theme, so enable the change font buttons
