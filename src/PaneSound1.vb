@@ -24,7 +24,6 @@ Public Class PaneSound1
         li.Add(New CTextItem("StartNavigation", "Start Navigation (Windows)"))
         li.Add(New CTextItem("MenuNavigation", "Menu Navigation"))
         li.Add(New CTextItem("LabelCheckboxInfo", "Check the checkbox to activate the sounds. Uncheck to deactivate the sounds."))
-        li = Nothing
     End Sub
 
     Public Sub New(ByRef sounds As CSAPGuiSettingsSounds)
@@ -76,10 +75,8 @@ Public Class PaneSound1
     ''' </summary>
     Private Function GetSelectedListItem() As Integer
         Dim Index As Integer
-        Dim Counter As Integer = 0
         For Each obj As ListViewItem In Me.ListViewSounds.SelectedItems
             If obj.Selected = True Then Index = obj.Index
-            Counter += 1
         Next
         Return Index
 

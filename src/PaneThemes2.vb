@@ -107,12 +107,10 @@ Public Class PaneThemes2
     ''' selection maps to the first entry.
     ''' </summary>
     Private Function GetSelectedListItem() As Integer
-        Dim sel As Integer = 0
         Dim tag As Integer = 0
         Dim item As ListViewItem
         For Each item In ListOfColors.SelectedItems
             If item.Selected Then tag = item.Index
-            sel += 1
         Next
         Return tag
     End Function

@@ -33,7 +33,7 @@ Public Class PaneThemesSystems
     Private mySystems As Collection = New Collection
     Private myThemes As Collection = New Collection
     Private myColors As Collection = New Collection
-    Private myAssigments As Collection = New Collection
+    Private myAssignments As Collection = New Collection
     Private Sub FillSystemList()
         GetSystems(mySystems)
 
@@ -58,7 +58,7 @@ Public Class PaneThemesSystems
         elem.Tag = -1
         TreeView2.Nodes.Add(elem)
         GetColors(myColors)
-        GetColorAssignments(myAssigments)
+        GetColorAssignments(myAssignments)
     End Sub
 
     Public Sub New()

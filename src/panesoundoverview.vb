@@ -10,7 +10,6 @@ Public Class PaneSoundOverview
         Dim li As ArrayList = tcoll.texts
         li.Add(New CTextItem("Title", "Sound Settings"))
         li.Add(New CTextItem("TitleInfo", "Activate sound settings for better perception of actions and navigation inside SAP Gui and its user interface elements."))
-        li = Nothing
     End Sub
 
     Public Sub New()

@@ -19,7 +19,7 @@ Module texts
         Dim SystemCollection As CTextCollection
         Dim ColorVariations As CTextCollection
         Dim SoundsOverViewText As CTextCollection
-        Dim SoundsColletion As CTextCollection
+        Dim SoundsCollection As CTextCollection
         Dim AccOverViewText As CTextCollection
         Dim AccTextCollection As CTextCollection
         With Globals.texts
@@ -68,9 +68,9 @@ Module texts
         PaneSoundOverview.GetLanguageTexts(SoundsOverViewText)
         textBlocks.Add(SoundsOverViewText)
 
-        SoundsColletion = New CTextCollection("PaneSound1")
-        PaneSound1.GetLanguageTexts(SoundsColletion)
-        textBlocks.Add(SoundsColletion)
+        SoundsCollection = New CTextCollection("PaneSound1")
+        PaneSound1.GetLanguageTexts(SoundsCollection)
+        textBlocks.Add(SoundsCollection)
 
         AccOverViewText = New CTextCollection("PaneAccOverview")
         PaneAccOverview.GetLanguageTexts(AccOverViewText)
