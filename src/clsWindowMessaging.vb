@@ -44,16 +44,16 @@ Public Class clsWindowMessaging
 
     Public Sub SendMessageToVB6()
         Dim hwnd As IntPtr = Me.VB6_WindowHandle
-        Dim wparam As IntPtr = Me.VBNET_TO_VB6_MessageId
+        Dim wMsg As IntPtr = Me.VBNET_TO_VB6_MessageId
         ' PostMessage queues the message and returns without waiting. Nothing is sent when no
         ' window carries the helper's title.
-        If Not IntPtr.Zero.Equals(hwnd) Then PostMessage(hwnd, wparam, 0, 0)
+        If Not IntPtr.Zero.Equals(hwnd) Then PostMessage(hwnd, wMsg, 0, 0)
     End Sub
 
     Public Sub SendMessageToCSHARP()
         Dim hwnd As IntPtr = Me.CSHARP_WindowHandle
-        Dim wparam As IntPtr = Me.VBNET_TO_CSHARP_MessageId
-        If Not IntPtr.Zero.Equals(hwnd) Then PostMessage(hwnd, wparam, 0, 0)
+        Dim wMsg As IntPtr = Me.VBNET_TO_CSHARP_MessageId
+        If Not IntPtr.Zero.Equals(hwnd) Then PostMessage(hwnd, wMsg, 0, 0)
     End Sub
 
     ''' <summary>
